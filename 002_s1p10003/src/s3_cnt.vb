@@ -1,0 +1,451 @@
+Partial Friend Class s3_cnt
+
+#Region "Windows 用フォーム デザイナ生成コード "
+
+	Public Sub New()
+		MyBase.New()
+		' An instance becomes the default instance only when it is created through DefInstance, or
+		' when it is the first instance of the entry-point form.
+		If m_vb6FormDefInstance Is Nothing Then
+			If m_InitializingDefInstance Then
+				m_vb6FormDefInstance = Me
+			Else
+				' The Catch covers an assembly with no entry point, where EntryPoint is Nothing.
+				Try 
+					'For the start-up form, the first instance created is the default instance.
+					If System.Reflection.Assembly.GetExecutingAssembly.EntryPoint.DeclaringType Is Me.GetType Then
+						m_vb6FormDefInstance = Me
+					End If
+				Catch
+				End Try
+			End If
+		End If
+		'This call is required by the Windows Form Designer.
+		InitializeComponent()
+	End Sub
+#End Region 
+#Region "Upgrade Support "
+	Private Shared m_vb6FormDefInstance As s3_cnt
+	Private Shared m_InitializingDefInstance As Boolean
+	Public Shared Property DefInstance() As s3_cnt
+		Get
+			' A closed (disposed) default form is replaced with a new instance on the next access.
+			If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
+				m_InitializingDefInstance = True
+				m_vb6FormDefInstance = New s3_cnt()
+				m_InitializingDefInstance = False
+			End If
+			DefInstance = m_vb6FormDefInstance
+		End Get
+		Set
+			m_vb6FormDefInstance = Value
+		End Set
+	End Property
+#End Region 
+    ''' <summary>
+    ''' Polls the board every tick. Any failed read stops the timer and leaves the labels at their
+    ''' last values. In this class only Load enables the timer again.
+    ''' </summary>
+    Private Sub CntStsTmr_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CntStsTmr.Tick
+
+        Dim mainsts1 As Short
+        Dim perr1 As Integer
+        Dim pevent1 As Integer
+        Dim exsts1 As Integer
+        Dim outp1 As Byte
+        Dim spd1, ctr1 As Integer
+        Dim erreqd As Integer
+        erreqd = 0
+
+        ' Main status bit 4 means an error cause is pending and bit 8 means an event cause is
+        ' pending. Both are checked on every tick.
+        erreqd = h1px_ReadMainSts(hDev, 0, 0, mainsts1)
+        If erreqd <> 0 Then
+            Call MntErrMsg(erreqd)
+            CntStsTmr.Enabled = False
+            Exit Sub
+        End If
+
+        'エラー要因が発生した時
+        'エラー要因を表示する。START,STOPボタンをEnable。
+        'タイマーは停止しない
+        If (mainsts1 And 4) Then
+            '要因取得
+            erreqd = h1px_ReadErrorSts(hDev, 0, 0, perr1)
+            If erreqd <> 0 Then
+                MntErrMsg(erreqd)
+                CntStsTmr.Enabled = False
+                Exit Sub
+            End If
+            ' cntMsg matches exact values only, so a cause with several bits set, such as 8 Or 32
+            ' = 40, leaves the status text empty.
+            Call cntMsg(perr1)
+            ' 2047 covers bits 0 to 10. A cause of 1024 re-enables the start buttons, but 4096 or
+            ' 24576 only shows its message and leaves them disabled.
+            If perr1 And 2047 Then
+                BtnPAcc.Enabled = True
+                BtnMAcc.Enabled = True
+                BtnPCst.Enabled = True
+                BtnMCst.Enabled = True
+            End If
+        End If
+
+        'イベント要因が発生した時、
+        'START,STOPボタンをEnable。
+        If (mainsts1 And 8) Then
+            erreqd = h1px_ReadEventSts(hDev, 0, 0, pevent1)
+            If erreqd <> 0 Then
+                MntErrMsg(erreqd)
+                CntStsTmr.Enabled = False
+                Exit Sub
+            End If
+            If pevent1 And 1 Then
+                ' Blocks this tick until main status bit 8 clears. DoEvents keeps the window
+                ' painting and lets other handlers, including later ticks of this timer, run
+                ' before the loop ends.
+                While mainsts1 And 8
+                    erreqd = h1px_ReadMainSts(hDev, 0, 0, mainsts1)
+                    If erreqd <> 0 Then
+                        MntErrMsg(erreqd)
+                        CntStsTmr.Enabled = False
+                        Exit Sub
+                    End If
+                    System.Windows.Forms.Application.DoEvents()
+                End While
+                ' Code 0 shows the normal-end message.
+                Call cntMsg(0)
+                BtnPAcc.Enabled = True
+                BtnMAcc.Enabled = True
+                BtnPCst.Enabled = True
+                BtnMCst.Enabled = True
+            End If
+        End If
+
+        '+ELS MELS SVALMが発生した時、ラベルの色を赤に変更
+        erreqd = h1px_ReadExSts(hDev, 0, 0, exsts1)
+        If erreqd <> 0 Then
+            MntErrMsg(erreqd)
+            CntStsTmr.Enabled = False
+            Exit Sub
+        End If
+
+        ' Extended status bit 32 is the servo alarm, bit 64 is +ELS and bit 128 is -ELS.
+        If (exsts1 And (32)) Then
+            LblAlm.BackColor = System.Drawing.Color.Red
+        Else
+            LblAlm.BackColor = System.Drawing.Color.White
+        End If
+
+        If (exsts1 And (64)) Then
+            LblPel.BackColor = System.Drawing.Color.Red
+        Else
+            LblPel.BackColor = System.Drawing.Color.White
+        End If
+
+        If (exsts1 And (128)) Then
+            LblMel.BackColor = System.Drawing.Color.Red
+        Else
+            LblMel.BackColor = System.Drawing.Color.White
+        End If
+
+        'サーボオンが発生した時、ラベルの色を緑に変更	
+        erreqd = h1px_ReadOutp(hDev, 0, 0, outp1)
+        If erreqd <> 0 Then
+            MntErrMsg(erreqd)
+            CntStsTmr.Enabled = False
+            Exit Sub
+        End If
+        ' Output bit 0 is the servo-on signal. OptSvon_Click toggles on this same bit.
+        If (outp1 And (1)) Then
+            LblSvon.BackColor = System.Drawing.Color.Lime
+        Else
+            LblSvon.BackColor = System.Drawing.Color.White
+        End If
+
+        '指令位置、指令速度情報を更新
+        erreqd = h1px_ReadCtr(hDev, 0, 0, 1, ctr1)
+        If erreqd <> 0 Then
+            MntErrMsg(erreqd)
+            CntStsTmr.Enabled = False
+            Exit Sub
+        End If
+        ' Position and speed are shown as raw Integer text, in pulses and pps.
+        LblCtr.Text = ctr1
+        erreqd = h1px_ReadSpd(hDev, 0, 0, spd1)
+        If erreqd <> 0 Then
+            MntErrMsg(erreqd)
+            CntStsTmr.Enabled = False
+            Exit Sub
+        End If
+        LblSpd.Text = spd1
+
+    End Sub
+    Private Sub s3_cnt_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+
+        ' The designer leaves both boxes unchecked, so no CheckStateChanged is raised here and the
+        ' signal logic is not written to the board at load.
+        ChkEls.CheckState = System.Windows.Forms.CheckState.Unchecked
+        ChkAlm.CheckState = System.Windows.Forms.CheckState.Unchecked
+        ' The designer leaves MaxLength at 0, which means no limit. Five characters caps a
+        ' digit-only entry at 99999.
+        TxtRFH.Text = "4000"
+        TxtRFH.MaxLength = 5
+
+        'タイマーコントロール用 タイマーのイベントを有効にする	
+        'タイマーのインターバルをセットする	
+        CntStsTmr.Enabled = True
+        CntStsTmr.Interval = 100
+
+    End Sub
+    Private Sub s3_cnt_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        Dim Cancel As Short = eventArgs.Cancel
+
+        eventArgs.Cancel = Cancel
+
+    End Sub
+    Private Sub s3_cnt_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
+
+        Dim menu As New s0_menu()
+
+        ' The timer is stopped before EndDev so that no tick calls the driver after it is closed.
+        CntStsTmr.Enabled = False
+
+        Call EndDev() 'ドライバーのクローズ
+
+        menu.Show() 'メニューのフォーム表示
+
+
+    End Sub
+    Private Sub BtnPAcc_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnPAcc.Click
+
+        Dim erreqd As Integer
+        ' The operation mode is the only difference between the + and - buttons: 0 for + and 8 for
+        ' -. The mode and speed must be written before the start call.
+        erreqd = h1px_WritOpeMode(hDev, 0, 0, 0)
+        If erreqd <> 0 Then
+            Call MntErrMsg(erreqd)
+            Exit Sub
+        End If
+
+        Dim Spd As Integer
+        ' Val reads leading digits and returns 0 for text with none. For example "12ab" gives 12
+        ' and "" gives 0. The fractional result is rounded into Integer.
+        Spd = Val(TxtRFH.Text)
+        erreqd = h1px_WritFHSpd(hDev, 0, 0, Spd)
+        If erreqd <> 0 Then
+            Call MntErrMsg(erreqd)
+            Exit Sub
+        End If
+        erreqd = h1px_AccStart(hDev, 0, 0)
+        If erreqd <> 0 Then
+            Call MntErrMsg(erreqd)
+            Exit Sub
+        End If
+
+        ' The status text is cleared only after the start succeeds. The buttons stay disabled
+        ' until the timer sees an error cause within bits 0 to 10, or an end event.
+        LblStatus.Text = ""
+
+        'Btn_p_acc Enabled を False にする	
+        'Btn_m_acc Enabled を False にする	
+        'BtnCstP Enabled を False にする	
+        'BtnCstM Enabled を False にする	
+
+        BtnPAcc.Enabled = False
+        BtnMAcc.Enabled = False
+        BtnPCst.Enabled = False
+        BtnMCst.Enabled = False
+
+    End Sub
+    Private Sub BtnMAcc_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnMAcc.Click
+
+        Dim erreqd As Integer
+        erreqd = h1px_WritOpeMode(hDev, 0, 0, 8)
+        If erreqd <> 0 Then
+            Call MntErrMsg(erreqd)
+            Exit Sub
+        End If
+
+        Dim Spd As Integer
+        Spd = Val(TxtRFH.Text)
+        erreqd = h1px_WritFHSpd(hDev, 0, 0, Spd)
+        If erreqd <> 0 Then
+            Call MntErrMsg(erreqd)
+            Exit Sub
+        End If
+        erreqd = h1px_AccStart(hDev, 0, 0)
+        If erreqd <> 0 Then
+            Call MntErrMsg(erreqd)
+            Exit Sub
+        End If
+
+        LblStatus.Text = ""
+
+        'Btn_p_acc Enabled を False にする	
+        'Btn_m_acc Enabled を False にする	
+        'BtnCstP Enabled を False にする	
+        'BtnCstM Enabled を False にする	
+
+        BtnPAcc.Enabled = False
+        BtnMAcc.Enabled = False
+        BtnPCst.Enabled = False
+        BtnMCst.Enabled = False
+
+    End Sub
+    Private Sub BtnPCst_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnPCst.Click
+
+        Dim erreqd As Integer
+        erreqd = h1px_WritOpeMode(hDev, 0, 0, 0)
+        If erreqd <> 0 Then
+            Call MntErrMsg(erreqd)
+            Exit Sub
+        End If
+
+        Dim Spd As Integer
+        Spd = Val(TxtRFH.Text)
+        erreqd = h1px_WritFHSpd(hDev, 0, 0, Spd)
+        If erreqd <> 0 Then
+            Call MntErrMsg(erreqd)
+            Exit Sub
+        End If
+        ' Same steps as the high-speed start, but the move runs at constant FH speed with no
+        ' acceleration.
+        erreqd = h1px_CnstStartFH(hDev, 0, 0)
+        If erreqd <> 0 Then
+            Call MntErrMsg(erreqd)
+            Exit Sub
+        End If
+
+        LblStatus.Text = ""
+
+        'Btn_p_acc Enabled を False にする	
+        'Btn_m_acc Enabled を False にする	
+        'BtnCstP Enabled を False にする	
+        'BtnCstM Enabled を False にする	
+        BtnPAcc.Enabled = False
+        BtnMAcc.Enabled = False
+        BtnPCst.Enabled = False
+        BtnMCst.Enabled = False
+
+    End Sub
+    Private Sub BtnMCst_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnMCst.Click
+
+        Dim erreqd As Integer
+        erreqd = h1px_WritOpeMode(hDev, 0, 0, 8)
+        If erreqd <> 0 Then
+            Call MntErrMsg(erreqd)
+            Exit Sub
+        End If
+
+        Dim Spd As Integer
+        Spd = Val(TxtRFH.Text)
+        erreqd = h1px_WritFHSpd(hDev, 0, 0, Spd)
+        If erreqd <> 0 Then
+            Call MntErrMsg(erreqd)
+            Exit Sub
+        End If
+        erreqd = h1px_CnstStartFH(hDev, 0, 0)
+        If erreqd <> 0 Then
+            Call MntErrMsg(erreqd)
+            Exit Sub
+        End If
+
+        LblStatus.Text = ""
+
+        'Btn_p_acc Enabled を False にする	
+        'Btn_m_acc Enabled を False にする	
+        'BtnCstP Enabled を False にする	
+        'BtnCstM Enabled を False にする	
+
+        BtnPAcc.Enabled = False
+        BtnMAcc.Enabled = False
+        BtnPCst.Enabled = False
+        BtnMCst.Enabled = False
+
+    End Sub
+    Private Sub BtnDstp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnDstp.Click
+        Dim erreqd As Integer
+        ' Stop commands leave the start buttons alone. They are re-enabled by the timer once the
+        ' board reports the stop.
+        erreqd = h1px_DecStop(hDev, 0, 0)
+        If erreqd <> 0 Then
+            Call MntErrMsg(erreqd)
+        End If
+    End Sub
+    Private Sub BtnQstp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnQstp.Click
+        Dim erreqd As Integer
+        erreqd = h1px_QuickStop(hDev, 0, 0)
+        If erreqd <> 0 Then
+            Call MntErrMsg(erreqd)
+        End If
+    End Sub
+    Private Sub OptSvon_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OptSvon.Click
+        Dim erreqd As Integer
+        Dim outp1 As Byte
+
+        'サーボオン出力の情報取得
+        erreqd = h1px_ReadOutp(hDev, 0, 0, outp1)
+
+        'サーボオン信号のON/OFF
+        If (outp1 And (1)) Then
+            erreqd = h1px_SvOff(hDev, 0, 0)
+        Else
+            erreqd = h1px_SvOn(hDev, 0, 0)
+        End If
+
+        If erreqd <> 0 Then
+            Call MntErrMsg(erreqd)
+        End If
+
+    End Sub
+    Private Sub ChkEls_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ChkEls.CheckStateChanged
+        Dim erreqd As Integer
+        ' Any state other than Unchecked, including Indeterminate, sends 1 and shows "A".
+        If ChkEls.CheckState <> 0 Then
+            erreqd = h1px_SetEls(hDev, 0, 0, 1, 0)
+            ChkEls.Text = "A"
+        Else
+            erreqd = h1px_SetEls(hDev, 0, 0, 0, 0)
+            ChkEls.Text = "B"
+        End If
+        If erreqd <> 0 Then
+            Call MntErrMsg(erreqd)
+        End If
+
+    End Sub
+    Private Sub ChkAlm_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ChkAlm.CheckStateChanged
+        Dim erreqd As Integer
+        If ChkAlm.CheckState <> 0 Then
+            erreqd = h1px_SetSvAlm(hDev, 0, 0, 1, 0)
+            ChkAlm.Text = "A"
+        Else
+            erreqd = h1px_SetSvAlm(hDev, 0, 0, 0, 0)
+            ChkAlm.Text = "B"
+        End If
+        If erreqd <> 0 Then
+            Call MntErrMsg(erreqd)
+        End If
+    End Sub
+    ''' <summary>
+    ''' Only an exact match writes text. 24576 is 8192 + 16384, so both bits must be set together.
+    ''' The return value is never assigned and callers ignore it.
+    ''' </summary>
+    Function cntMsg(ByVal code As Integer) As Object
+        Dim msgtext1 As String
+        msgtext1 = ""
+        If code = 0 Then msgtext1 = msgtext1 & "正常終了."
+        If code = 1 Then msgtext1 = msgtext1 & "CMP1による停止."
+        If code = 2 Then msgtext1 = msgtext1 & "CMP2による停止."
+        If code = 4 Then msgtext1 = msgtext1 & "CMP3による停止."
+        If code = 8 Then msgtext1 = msgtext1 & "+ELSによる停止."
+        If code = 16 Then msgtext1 = msgtext1 & "-ELSによる停止."
+        If code = 32 Then msgtext1 = msgtext1 & "SVALMによる停止."
+        If code = 64 Then msgtext1 = msgtext1 & "CSTPによる停止."
+        If code = 256 Then msgtext1 = msgtext1 & "DLSによる停止."
+        If code = 512 Then msgtext1 = msgtext1 & "ﾊﾝﾄﾞﾙﾊﾟﾙｽﾊﾞｯﾌｧｵｰﾊﾞｰﾌﾛｰ."
+        If code = 1024 Then msgtext1 = msgtext1 & "通信ｴﾗｰによる停止."
+        If code = 4096 Then msgtext1 = msgtext1 & "位置のｵｰﾊﾞﾗｲﾄﾞ失敗."
+        If code = 24576 Then msgtext1 = msgtext1 & "同相ｴﾗｰ."
+        LblStatus.Text = msgtext1
+    End Function
+End Class
