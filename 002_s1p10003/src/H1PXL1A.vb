@@ -568,6 +568,7 @@ Module h1pxl1a
             End If
         Else                                			'Filter other.
             h1px_InitMotionModule = 256             'Module number error.
+            Exit Function
         End If		 		'Check filter end.
 
         '-- Function end --
