@@ -166,25 +166,21 @@ static uint16_t main_status(Axis *a)
     return (a->moving ? 1 : 0) | (a->ist ? 8 : 0) | (((~a->port >> 4) & 7) << 12);
 }
 
+/* Looks up a board and checks a line number and an index below count (a module ID or a word
+ * number), for the central and local calls. */
+static Board *line_of(int32_t h, int16_t line, int16_t index, int count, int *rc)
+{
+    Board *b = board_of(h);
+    *rc = !b ? INVALID_HANDLE : (line < 0 || line >= LINES || index < 0 || index >= count) ? ILLEGAL_PARAM : 0;
+    return *rc ? NULL : b;
+}
+
 /* Looks up a motion module for the Pcl calls; NULL with *rc set when there is none. */
 static Axis *motion(int32_t h, int16_t line, int16_t mid, int *rc)
 {
-    Board *b = board_of(h);
-    *rc = 0;
-    if (!b) { *rc = INVALID_HANDLE; return NULL; }
-    if (line < 0 || line >= LINES || mid < 0 || mid >= MODULES || filter(line, mid) != FILTER_MOTION) {
-        *rc = ILLEGAL_PARAM;
-        return NULL;
-    }
-    return &b->axis[mid];
-}
-
-/* Looks up a board and checks a line number, for the central and local calls. */
-static Board *line_of(int32_t h, int16_t line, int *rc)
-{
-    Board *b = board_of(h);
-    *rc = !b ? INVALID_HANDLE : (line < 0 || line >= LINES) ? ILLEGAL_PARAM : 0;
-    return *rc ? NULL : b;
+    Board *b = line_of(h, line, mid, MODULES, rc);
+    if (b && filter(line, mid) != FILTER_MOTION) *rc = ILLEGAL_PARAM;
+    return *rc ? NULL : &b->axis[mid];
 }
 
 int mct110_GetMstBrdCount(int32_t *count)
@@ -223,7 +219,7 @@ int mct110_CloseMstBrd(int32_t h)
 int mct110_rCenMsts(int32_t h, int16_t line, int16_t *sts)
 {
     int rc;
-    Board *b = line_of(h, line, &rc);
+    Board *b = line_of(h, line, 0, 1, &rc);
     if (b) *sts = b->msts[line];
     return rc;
 }
@@ -231,14 +227,14 @@ int mct110_rCenMsts(int32_t h, int16_t line, int16_t *sts)
 int mct110_rCenIsts(int32_t h, int16_t line, int16_t *sts)
 {
     int rc;
-    if (line_of(h, line, &rc)) *sts = 0;  /* the simulated line raises no interrupt status */
+    if (line_of(h, line, 0, 1, &rc)) *sts = 0;  /* the simulated line raises no interrupt status */
     return rc;
 }
 
 int mct110_wCenCmd(int32_t h, int16_t line, int16_t cmd)
 {
     int rc;
-    Board *b = line_of(h, line, &rc);
+    Board *b = line_of(h, line, 0, 1, &rc);
     if (!b) return rc;
     switch ((uint16_t)cmd) {
     case 0x100: b->msts[line] = 0; memset(b->cycerr[line], 0, sizeof b->cycerr[line]); break;
@@ -262,49 +258,40 @@ int mct110_wCenCmd(int32_t h, int16_t line, int16_t cmd)
 int mct110_rLclInfo(int32_t h, int16_t line, int16_t mid, uint8_t *data)
 {
     int rc;
-    if (!line_of(h, line, &rc)) return rc;
-    if (mid < 0 || mid >= MODULES) return ILLEGAL_PARAM;
-    *data = filter(line, mid);
-    return 0;
+    if (line_of(h, line, mid, MODULES, &rc)) *data = filter(line, mid);
+    return rc;
 }
 
 int mct110_rLclCycErr(int32_t h, int16_t line, int16_t word, int16_t *flag)
 {
     int rc;
-    Board *b = line_of(h, line, &rc);
-    if (!b) return rc;
-    if (word < 0 || word > 3) return ILLEGAL_PARAM;
-    *flag = b->cycerr[line][word];
-    return 0;
+    Board *b = line_of(h, line, word, 4, &rc);
+    if (b) *flag = b->cycerr[line][word];
+    return rc;
 }
 
 int mct110_wLclCycErr(int32_t h, int16_t line, int16_t word, int16_t flag)
 {
     int rc;
-    Board *b = line_of(h, line, &rc);
-    if (!b) return rc;
-    if (word < 0 || word > 3) return ILLEGAL_PARAM;
-    b->cycerr[line][word] &= ~flag;
-    return 0;
+    Board *b = line_of(h, line, word, 4, &rc);
+    if (b) b->cycerr[line][word] &= ~flag;
+    return rc;
 }
 
 int mct110_wLclSetInt(int32_t h, int16_t line, int16_t word, int16_t data)
 {
     int rc;
-    Board *b = line_of(h, line, &rc);
-    if (!b) return rc;
-    if (word < 0 || word > 15) return ILLEGAL_PARAM;
-    b->inten[word] = data;
-    return 0;
+    Board *b = line_of(h, line, word, 16, &rc);
+    if (b) b->inten[word] = data;
+    return rc;
 }
 
 /* Module m sits at bit 4 * (m mod 4) of word m / 4, set while it has main status bit 2 or 3. */
 int mct110_rLclInt(int32_t h, int16_t line, int16_t word, int16_t *flag)
 {
     int rc;
-    Board *b = line_of(h, line, &rc);
+    Board *b = line_of(h, line, word, 16, &rc);
     if (!b) return rc;
-    if (word < 0 || word > 15) return ILLEGAL_PARAM;
     uint16_t f = 0;
     for (int i = 0; i < 4; i++)
         if (filter(line, word * 4 + i) == FILTER_MOTION && (main_status(&b->axis[word * 4 + i]) & 0xC))
@@ -317,15 +304,15 @@ int mct110_rLclInt(int32_t h, int16_t line, int16_t word, int16_t *flag)
 int mct110_wLclInt(int32_t h, int16_t line, int16_t word, int16_t flag)
 {
     int rc;
-    line_of(h, line, &rc);
-    return rc ? rc : (word < 0 || word > 15) ? ILLEGAL_PARAM : 0;
+    line_of(h, line, word, 16, &rc);
+    return rc;
 }
 
 static uint16_t *dio_port(int32_t h, int16_t line, int16_t mid, int16_t port, int *rc)
 {
-    Board *b = line_of(h, line, rc);
+    Board *b = line_of(h, line, mid, MODULES, rc);
     if (!b) return NULL;
-    if (mid < 0 || mid >= MODULES || filter(line, mid) != FILTER_DIO || (port != 0 && port != 2)) {
+    if (filter(line, mid) != FILTER_DIO || (port != 0 && port != 2)) {
         *rc = ILLEGAL_PARAM;
         return NULL;
     }
