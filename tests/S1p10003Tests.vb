@@ -80,6 +80,7 @@ Public Class MotionScreenTests
         ' A constant-speed positioning move, quick-stopped on its way, leaves the axis off its origin.
         Dim pos As s4_pos = Open(Of s4_pos)(Function(m) m.OprMode4)
         pos.TxtRMV.Text = "100000"
+        pos.TxtRFH.Text = "99999"
         pos.BtnCPos.PerformClick()
         Pump(200)
         pos.BtnQstp.PerformClick()
