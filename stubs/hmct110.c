@@ -31,7 +31,7 @@ typedef struct {
 /* Register addresses and command codes, as named in H1PXL1A.vb. A read register RRxx reads
  * what was written at RRxx - 40h, except the ones computed from the axis's state. */
 enum {
-    SRST = 0x04, CMEMG = 0x05, INTRS = 0x08, QSTOP = 0x49, SDSTP = 0x4A,
+    SRST = 0x04, CMEMG = 0x05, QSTOP = 0x49, SDSTP = 0x4A,
     STAFL = 0x50, STAFH = 0x51, STAUD = 0x53, RMSTFL = 0x58, RMSTFH = 0x59, RMSTUD = 0x5B,
     WRMV = 0x90, WRFL = 0x91, WRFH = 0x92, WRMD = 0x97, WRCTR1 = 0xA3, WRCTR3 = 0xA5,
     RRCUN1 = 0xE3, RRCUN3 = 0xE5, RRSTS = 0xF1, RREST = 0xF2, RRIST = 0xF3, RRSPD = 0xF5
