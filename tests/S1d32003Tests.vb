@@ -81,7 +81,7 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub OptionOutputsLightTheInputsThroughEachBoardsMask()
+    Public Sub OptionOutputsLightTheirInputsOnEitherBoard()
         form.BtnMOut2.PerformClick()
         Pump(300)
         Assert.Equal(Color.Lime, form.BtnMOut2.BackColor)
@@ -92,7 +92,7 @@ Public Class MainFormTests
         Pump(300)
         Assert.Equal(SystemColors.Control, form.BtnMOut2.BackColor)
         Assert.Equal(Color.Lime, form.BtnMOut1.BackColor)
-        Assert.Equal(Color.White, form.LblMIn1.BackColor)
+        Assert.Equal(Color.Lime, form.LblMIn1.BackColor)
         form.BtnMOut1.PerformClick()
     End Sub
 
@@ -171,14 +171,14 @@ Public Class BoardHelperTests
     End Sub
 
     <Fact>
-    Public Sub OptionInputIsMaskedByTheAccessMode()
+    Public Sub OptionInputKeepsTheLowByteInEitherAccessMode()
         Dim w As Short
         mct110_wOptPortW(h0, &H12S, &HFFFS)
         mct110_wOptPortW(h1, &H202S, &HFFS)
         Assert.Equal(0, o_rinp(h0, gHmct110Info(0), w))
         Assert.Equal(&HFFS, w)
         Assert.Equal(0, o_rinp(h1, gHmct110Info(1), w))
-        Assert.Equal(&HADS, w)
+        Assert.Equal(&HFFS, w)
         mct110_wOptPortW(h0, &H12S, &HF5S)
         o_wout(h0, gHmct110Info(0), 1S)
         o_rout(h0, gHmct110Info(0), w)

@@ -190,6 +190,7 @@ Friend Class MainForm
 			Exit Sub
 		End If
 		
+		CmbMid.Items.Clear()
 		cnt = 0
 		dioCnt = 0
 		' All 64 IDs are scanned in ascending order, so the first combo entry is the lowest DIO

@@ -14,9 +14,7 @@ Module opt_ctl
 			wData = w And &HFFS
 		Else
 			rtc = rtc Or mct110_rOptPortW(hDev, &H200S, w) ' IN1 L access
-			' In this mode only the bits in mask &HAD are kept, whereas the other mode keeps the
-			' low eight bits.
-			wData = w And &HADS
+			wData = w And &HFFS
 		End If
 		
 		o_rinp = rtc
