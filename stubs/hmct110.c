@@ -2,7 +2,8 @@
  * Stand-in for the board driver hmct110.dll, which drives a PCI master board that this machine
  * does not have. Mono loads it as libhmct110.so for Lib "hmct110.dll". It simulates two boards
  * and the modules on line 0 of each, and holds only the functions the programs call, with the
- * signatures of hmct110.vb. Every answer comes from the state kept here.
+ * signatures of hmct110.vb, and one call of its own that only tests make (sim_StopByError).
+ * Every answer comes from the state kept here.
  *
  * Board 0: I/O space at D000h, IRQ 10, 8-byte option port mode.
  * Board 1: memory space at FEBF0000h, IRQ 11, 512-byte option port mode.
@@ -43,6 +44,7 @@ typedef struct {
     int32_t reg[256];
     int32_t ctr[3];
     int32_t ist;          /* event cause: bit 0 when a move ends */
+    int32_t est;          /* error cause that stopped the axis (RREST), 0 for none */
     uint8_t port;         /* bit 0 servo on, bits 4-6 the inverted group number */
     int32_t place;        /* where the axis stands; the origin sensor is at 0 */
     int moving, origin, dir, armed;
@@ -158,12 +160,16 @@ static void command(Axis *a, int cmd)
     }
 }
 
-/* Bit 0 moving, bit 3 an event cause, bits 12-14 the group; bit 2 (an error cause) stays clear,
- * as RREST is always 0. */
+static int group_of(Axis *a)
+{
+    return (~a->port >> 4) & 7;
+}
+
+/* Bit 0 moving, bit 2 an error cause, bit 3 an event cause, bits 12-14 the group. */
 static uint16_t main_status(Axis *a)
 {
     update(a);
-    return (a->moving ? 1 : 0) | (a->ist ? 8 : 0) | (((~a->port >> 4) & 7) << 12);
+    return (a->moving ? 1 : 0) | (a->est ? 4 : 0) | (a->ist ? 8 : 0) | (group_of(a) << 12);
 }
 
 /* Looks up a board and checks a line number and an index below count (a module ID or a word
@@ -236,21 +242,22 @@ int mct110_wCenCmd(int32_t h, int16_t line, int16_t cmd)
     int rc;
     Board *b = line_of(h, line, 0, 1, &rc);
     if (!b) return rc;
+    /* 2001h and 2002h start and stop the group whose number stands in bits 8-11. */
+    if (((uint16_t)cmd & 0xF0FC) == 0x2000) {
+        for (int m = 0; m < MODULES; m++) {
+            Axis *a = &b->axis[m];
+            if (group_of(a) != ((uint16_t)cmd >> 8 & 0xF)) continue;
+            update(a);
+            if ((cmd & 0xFF) == 1 && a->armed) start(a, a->armed);
+            if ((cmd & 0xFF) == 2 && a->moving && (a->reg[WRMD] & MODE_STP)) stop(a);
+        }
+        return 0;
+    }
     switch ((uint16_t)cmd) {
     case 0x100: b->msts[line] = 0; memset(b->cycerr[line], 0, sizeof b->cycerr[line]); break;
     case 0x1000: b->msts[line] |= 1; break;
     case 0x3000: b->msts[line] |= (b->msts[line] & 1) ? 0x1000 : 8; break;
     case 0x3100: b->msts[line] &= ~(0x1000 | 8); break;
-    case 0x2001:
-        for (int m = 0; m < MODULES; m++)
-            if (b->axis[m].armed) start(&b->axis[m], b->axis[m].armed);
-        break;
-    case 0x2002:
-        for (int m = 0; m < MODULES; m++) {
-            update(&b->axis[m]);
-            if (b->axis[m].moving && (b->axis[m].reg[WRMD] & MODE_STP)) stop(&b->axis[m]);
-        }
-        break;
     }
     return 0;
 }
@@ -377,7 +384,7 @@ int mct110_rPclReg(int32_t h, int16_t line, int16_t mid, int16_t cmd, int32_t *v
     case RRCUN1: case RRCUN1 + 1: case RRCUN3: *value = a->ctr[cmd - RRCUN1]; break;
     case RRSPD: *value = a->moving ? a->speed : 0; break;
     case RRSTS: *value = (!a->moving && a->place == 0) ? 0x100 : 0; break;
-    case RREST: *value = 0; break;  /* nothing stops the axis by fault */
+    case RREST: *value = a->est; a->est = 0; break;
     case RRIST: *value = a->ist; a->ist = 0; break;
     default:
         if ((uint16_t)cmd < 0x40 || (uint16_t)cmd > 0xFF) return ILLEGAL_PARAM;
@@ -431,5 +438,18 @@ int mct110_wOptPortB(int32_t h, int16_t adrs, uint8_t data)
     Board *b = board_of(h);
     if (!b) return INVALID_HANDLE;
     b->opt[(uint16_t)adrs] = data;
+    return 0;
+}
+
+/* Not a driver function: a test's own call stops a moving axis by a fault, as its sensors or
+ * the module would, leaving the error cause for RREST; no event cause is raised. */
+int sim_StopByError(int32_t h, int16_t line, int16_t mid, int32_t cause)
+{
+    int rc;
+    Axis *a = motion(h, line, mid, &rc);
+    if (!a) return rc;
+    update(a);
+    a->moving = a->armed = 0;
+    a->est = cause;
     return 0;
 }

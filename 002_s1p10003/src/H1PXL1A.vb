@@ -456,7 +456,7 @@ Module h1pxl1a
                     RtCode = mct110_rCenMsts(hDevID, sMtn, wIre)
                     If (RtCode <> 0) Then
                         RtCode = (RtCode Or CLng(LINE1_ERROR * (2 ^ (sMtn))))
-                        Exit Do 		'Status: Error
+                        Exit For 		'Status: Error
                     End If
 
                     Sleep(1)			'Wait 1ms:
@@ -465,7 +465,7 @@ Module h1pxl1a
                     If (wIre And 8S) Then
                         'Emergency stop(Center).
                         RtCode = (&H10000 Or CLng(LINE1_ERROR * (2 ^ (sMtn))))
-                        Exit Do 		'Status: Error
+                        Exit For 		'Status: Error
                     End If
                 Loop
             End If
@@ -835,6 +835,7 @@ Module h1pxl1a
         RtCode = mct110_wPclReg(hDevID, 0S, wMid, WRMD, uiMod)
         If (RtCode <> 0) Then
             h1px_SetDls = (RtCode)
+            Exit Function
         End If
 
         RtCode = mct110_wPclReg(hDevID, 0S, wMid, WRENV1, uiMot)
@@ -1137,7 +1138,7 @@ Module h1pxl1a
 
         ' Set ENV2 and ENV3 registers.
         RtCode = mct110_wPclReg(hDevID, 0S, wMid, WRENV2, uiMot)
-        RtCode = mct110_wPclReg(hDevID, 0S, wMid, WRENV3, uiCtr)
+        RtCode = (RtCode Or mct110_wPclReg(hDevID, 0S, wMid, WRENV3, uiCtr))
         If (RtCode <> 0) Then
             h1px_SetEz = (RtCode)
             Exit Function
@@ -1604,6 +1605,7 @@ Module h1pxl1a
         wRtc = mct110_rPclReg(hDevID, 0S, wMid, RRENV2, uiCtr)
         If (wRtc <> 0) Then
             h1px_SetCtr3 = (wRtc)
+            Exit Function
         End If
 
         uiCtr = uiCtr And (&HFFFFE3FF)
@@ -1641,6 +1643,7 @@ Module h1pxl1a
         wRtc = mct110_rPclReg(hDevID, 0S, wMid, RRMD, uiMot)
         If (wRtc <> 0) Then
             h1px_SetFHAdj = (wRtc)
+            Exit Function
         End If
 
         If (wEnbl = 0S) Then
@@ -2537,7 +2540,8 @@ Module h1pxl1a
     Public Function h1px_SetGroup(ByVal hDevID As Integer, ByVal wLine As Short, ByVal wMid As Short, _
                                   ByVal wGroup As Short) As Integer
         ' wGroup from 0 to 8 is accepted. The group is written into bits 4 to 6 of the module's
-        ' I/O port, and bits 4 to 6 are forced on before the mask from wGroup is applied.
+        ' I/O port, and bits 4 to 6 are forced on before the mask from wGroup is applied. Bits 0 to
+        ' 3 (servo on, reset, torque and gain) keep their state.
         Dim byOut As Byte
         Dim wRtc As Integer
 
@@ -2559,10 +2563,11 @@ Module h1pxl1a
         wRtc = wRtc Or mct110_rPclPort(hDevID, 0S, wMid, byOut)
         If (wRtc <> 0) Then
             h1px_SetGroup = (wRtc)            'Return Status:Read-fail
+            Exit Function
         End If
 
         byOut = byOut Or &H70S
-        byOut = byOut And (((wGroup Xor &HFFFFS) * 2 ^ 4) And &HFFS)
+        byOut = byOut And ((((wGroup Xor &HFFFFS) * 2 ^ 4) And &HFFS) Or &HFS)
         wRtc = wRtc Or mct110_wPclPort(hDevID, 0S, wMid, byOut)
         h1px_SetGroup = (wRtc)
 
@@ -2584,7 +2589,7 @@ Module h1pxl1a
             Exit Function
         End If
 
-        wKod = (&H2002S Or (wGroup / 2 ^ 8))		 '2002:Group stop.
+        wKod = (&H2002S Or (wGroup * 2 ^ 8))		 '2002:Group stop.
 
         wRtc = mct110_wCenCmd(hDevID, 0S, wKod)
         If (wRtc <> 0) Then
@@ -2632,7 +2637,7 @@ Module h1pxl1a
                     Exit Function
                 End If
 
-                wGrp = CShort((wKod / 2 ^ 12) And CLng(&H7S))
+                wGrp = CShort((wKod And &H7000S) \ 2 ^ 12)
                 If (wGrp = wGroup) Then                                                      'Match same group.
                     wRtc = mct110_wPclCmd(hDevID, 0S, wLoc, STAUD)        'Command.
                     If (wRtc <> 0) Then
@@ -2643,7 +2648,7 @@ Module h1pxl1a
             End If					'Check filter end, then command.
         Next wLoc			'Loop repeat.
 
-        wKod = (&H2001S Or (wGroup / 2 ^ 8))              '2001:Group start.
+        wKod = (&H2001S Or (wGroup * 2 ^ 8))              '2001:Group start.
         wRtc = mct110_wCenCmd(hDevID, 0S, wKod)
         If (wRtc <> 0) Then
             h1px_GrpAccStart = wRtc
@@ -2687,7 +2692,7 @@ Module h1pxl1a
                     h1px_GrpCnstStartFH = (wRtc)                    'Return Status:Read-fail
                     Exit Function
                 End If
-                wGrp = CShort((wKod / 2 ^ 12) And CLng(&H7S))
+                wGrp = CShort((wKod And &H7000S) \ 2 ^ 12)
                 If (wGrp = wGroup) Then                                         'Match same group.
                     wRtc = mct110_wPclCmd(hDevID, 0S, wLoc, STAFH)
                     If (wRtc <> 0) Then
@@ -2698,7 +2703,7 @@ Module h1pxl1a
             End If				'Check filter end, Then command.
         Next wLoc				'roop repeat.
 
-        wKod = (&H2001S Or (wGroup / 2 ^ 8))            '2001:Group start.
+        wKod = (&H2001S Or (wGroup * 2 ^ 8))            '2001:Group start.
         wRtc = mct110_wCenCmd(hDevID, 0S, wKod)
         If (wRtc <> 0) Then
             h1px_GrpCnstStartFH = wRtc
@@ -2743,7 +2748,7 @@ Module h1pxl1a
                     h1px_GrpCnstStartFL = (wRtc)										'Return Status:Read-fail
                     Exit Function
                 End If
-                wGrp = CShort((wKod / 2 ^ 12) And CLng(&H7S))
+                wGrp = CShort((wKod And &H7000S) \ 2 ^ 12)
                 If (wGrp = wGroup) Then                                         'Match same group.
                     wRtc = mct110_wPclCmd(hDevID, 0S, wLoc, STAFL)
                     If (wRtc <> 0) Then
@@ -2754,7 +2759,7 @@ Module h1pxl1a
             End If					'Check filter end, then command.
         Next wLoc            'Loop repeat.
 
-        wKod = (&H2001S Or (wGroup / 2 ^ 8))                                '2001:Group start.
+        wKod = (&H2001S Or (wGroup * 2 ^ 8))                                '2001:Group start.
         wRtc = mct110_wCenCmd(hDevID, 0S, wKod)
         If (wRtc <> 0) Then
             h1px_GrpCnstStartFL = wRtc
@@ -2780,6 +2785,10 @@ Module h1pxl1a
         End If
 
         wRtc = mct110_rPclPort(hDevID, 0S, wMid, byRes)
+        If (wRtc <> 0) Then
+            h1px_SvOn = wRtc
+            Exit Function
+        End If
         byRes = byRes Or &H1S
         wRtc = mct110_wPclPort(hDevID, 0S, wMid, byRes)
         h1px_SvOn = wRtc
@@ -2801,6 +2810,10 @@ Module h1pxl1a
         End If
 
         wRtc = mct110_rPclPort(hDevID, 0S, wMid, byRes)
+        If (wRtc <> 0) Then
+            h1px_SvOff = wRtc
+            Exit Function
+        End If
         byRes = byRes And &HFES
         wRtc = mct110_wPclPort(hDevID, 0S, wMid, byRes)
         h1px_SvOff = wRtc
@@ -2823,6 +2836,10 @@ Module h1pxl1a
         End If
 
         wRtc = mct110_rPclPort(hDevID, 0S, wMid, byRdt)	'Read port.
+        If (wRtc <> 0) Then
+            h1px_SvResetOn = wRtc
+            Exit Function
+        End If
         byRdt = byRdt Or &H2S									'Set bit.
         wRtc = mct110_wPclPort(hDevID, 0S, wMid, byRdt)	'Write port.
         h1px_SvResetOn = wRtc
@@ -2845,6 +2862,10 @@ Module h1pxl1a
         End If
 
         wRtc = mct110_rPclPort(hDevID, 0S, wMid, byRdt)	'Read port.
+        If (wRtc <> 0) Then
+            h1px_SvResetOff = wRtc
+            Exit Function
+        End If
         byRdt = byRdt And &HFDS								'Clear bit.
         wRtc = mct110_wPclPort(hDevID, 0S, wMid, byRdt)	'Write port.
         h1px_SvResetOff = wRtc
@@ -2868,6 +2889,10 @@ Module h1pxl1a
         End If
 
         wRtc = mct110_rPclPort(hDevID, 0S, wMid, byRdt)	'Read port.
+        If (wRtc <> 0) Then
+            h1px_SvTlOn = wRtc
+            Exit Function
+        End If
         byRdt = byRdt Or &H4S									'Set bit.
         wRtc = mct110_wPclPort(hDevID, 0S, wMid, byRdt)	'Write port.
         h1px_SvTlOn = wRtc
@@ -2890,6 +2915,10 @@ Module h1pxl1a
         End If
 
         wRtc = mct110_rPclPort(hDevID, 0S, wMid, byRdt)	'Read port.
+        If (wRtc <> 0) Then
+            h1px_SvTlOff = wRtc
+            Exit Function
+        End If
         byRdt = byRdt And &HFBS														    'Clear bit.
         wRtc = mct110_wPclPort(hDevID, 0S, wMid, byRdt)	'Write port.
         h1px_SvTlOff = wRtc
@@ -2913,6 +2942,10 @@ Module h1pxl1a
         End If
 
         wRtc = mct110_rPclPort(hDevID, 0S, wMid, byRdt)	    'Read port.
+        If (wRtc <> 0) Then
+            h1px_SvGainOn = wRtc
+            Exit Function
+        End If
         byRdt = byRdt Or &H8S											        'Set bit.
         wRtc = mct110_wPclPort(hDevID, 0S, wMid, byRdt)	    'Write port.
         h1px_SvGainOn = wRtc
@@ -2935,6 +2968,10 @@ Module h1pxl1a
         End If
 
         wRtc = mct110_rPclPort(hDevID, 0S, wMid, byRdt)	    'Read port.
+        If (wRtc <> 0) Then
+            h1px_SvGainOff = wRtc
+            Exit Function
+        End If
         byRdt = byRdt And &HF7S										       'Clear bit.
         wRtc = mct110_wPclPort(hDevID, 0S, wMid, byRdt)	    'Write port.
         h1px_SvGainOff = wRtc
@@ -2958,6 +2995,10 @@ Module h1pxl1a
         End If
 
         wRtc = mct110_rPclPort(hDevID, 0S, wMid, byRdt)	'Read port.
+        If (wRtc <> 0) Then
+            h1px_PMOn = wRtc
+            Exit Function
+        End If
         byRdt = byRdt And &HFES									'Clear bit.
         wRtc = mct110_wPclPort(hDevID, 0S, wMid, byRdt)	'Write port.
         h1px_PMOn = wRtc
@@ -2981,6 +3022,10 @@ Module h1pxl1a
         End If
 
         wRtc = mct110_rPclPort(hDevID, 0S, wMid, byRdt)	'Read port.
+        If (wRtc <> 0) Then
+            h1px_PMOff = wRtc
+            Exit Function
+        End If
         byRdt = byRdt Or &H1S										'Set bit.
         wRtc = mct110_wPclPort(hDevID, 0S, wMid, byRdt)	'Write port.
         h1px_PMOff = wRtc
@@ -3048,7 +3093,7 @@ Module h1pxl1a
             End If
         End If
 
-        If ((65535 < dwRts) Or (dwRts = 0S)) Then
+        If ((65535 < dwRts) Or (CInt(dwRts) < 1S)) Then
             h1px_CalAccRate = 256 			'Error: Illegal parameter
             Exit Function
         End If
