@@ -116,7 +116,8 @@ Module s1p10002Module
 		Dim rcsts As Short
 		err_msg = ""
 		
-		' Each bit set in code adds one line, so several causes can be listed together. With no
+		' Each bit set in code adds one line, so several causes can be listed together. Bits 24 to
+		' 26 are the exception: they hold one communication error number from 1 to 6. With no
 		' known bit set, the message box is empty.
 		If (code And 1) Then
 			err_msg = err_msg & vbCrLf & "ﾃﾞﾊﾞｲｽが存在しない."
@@ -172,22 +173,22 @@ Module s1p10002Module
 		If (code And &H80000) Then
 			err_msg = err_msg & vbCrLf & "その他の通信ｴﾗｰ."
 		End If
-		If (code And NO_RESPONCE) Then
+		If (code And &H7000000) = NO_RESPONCE Then
 			err_msg = err_msg & vbCrLf & "ﾛｰｶﾙ無応答."
 		End If
-		If (code And CRC_ERROR) Then
+		If (code And &H7000000) = CRC_ERROR Then
 			err_msg = err_msg & vbCrLf & "CRCｴﾗｰ."
 		End If
-		If (code And PMD_ERROR) Then
+		If (code And &H7000000) = PMD_ERROR Then
 			err_msg = err_msg & vbCrLf & "PMD設定ｴﾗｰ."
 		End If
-		If (code And ILL_DATA_RECEPT) Then
+		If (code And &H7000000) = ILL_DATA_RECEPT Then
 			err_msg = err_msg & vbCrLf & "I/Oﾃﾞﾊﾞｲｽへﾃﾞｰﾀを送信した."
 		End If
-		If (code And DATA_BUF_OVERFLOW) Then
+		If (code And &H7000000) = DATA_BUF_OVERFLOW Then
 			err_msg = err_msg & vbCrLf & "受信ﾊﾞｯﾌｧｵｰﾊﾞﾌﾛｰ."
 		End If
-		If (code And SEND_NO_DATA) Then
+		If (code And &H7000000) = SEND_NO_DATA Then
 			err_msg = err_msg & vbCrLf & "送信ﾃﾞｰﾀなし."
 		End If
 		If (code And &H400000) Then

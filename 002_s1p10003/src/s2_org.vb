@@ -74,9 +74,8 @@ Friend Class s2_org
             '停止理由表示
             orgMsg(mstat)
 
-            ' Any of the low 11 bits (mask 2047) re-enables the homing buttons. Codes 4096 and
-            ' 24576 lie outside this mask, so they are shown but leave the buttons disabled.
-            If (mstat And 2047) <> 0 Then
+            ' Any stop cause from 1 through 16384 (mask 30719) re-enables the homing buttons.
+            If (mstat And 30719) <> 0 Then
                 BtnOrg0.Enabled = True
                 BtnOrg1.Enabled = True
                 BtnOrg2.Enabled = True
@@ -93,8 +92,9 @@ Friend Class s2_org
 
             If (estat And &H1S) <> 0 Then
                 ' This polls until bit &H8 of the main status clears. DoEvents keeps the form
-                ' responsive, but it also lets further Tick events run this handler again before
-                ' the loop ends.
+                ' responsive; the timer waits meanwhile, so no tick runs this handler again, and a
+                ' close during the wait ends it without using the closed device.
+                OrgStsTmr.Enabled = False
                 Do While (sts2 And &H8S) <> 0
                     rtn = h1pxl1a.h1px_ReadMainSts(hDev, 0, 0, sts2)
                     If rtn <> 0 Then
@@ -103,7 +103,9 @@ Friend Class s2_org
                         Exit Sub
                     End If
                     Application.DoEvents()
+                    If hDev = -1 Then Exit Sub
                 Loop
+                OrgStsTmr.Enabled = True
 
                 '停止理由表示
                 orgMsg(0)
@@ -386,6 +388,10 @@ Friend Class s2_org
 		Dim rtn As Integer
 
         rtn = h1pxl1a.h1px_ReadOutp(hDev, 0, 0, sts)
+        If rtn <> 0 Then
+            Call MntErrMsg(rtn)
+            Exit Sub
+        End If
 
         ' Bit 1 of the output byte is the same bit the tick shows on LblSvon. The button toggles
         ' the servo from its current state.
@@ -490,9 +496,9 @@ Friend Class s2_org
 
 	End Sub
     ''' <summary>
-    ''' This matches only exact values, so a status with several bits set (8 + 16 = 24, for example)
-    ''' matches nothing and blanks the label. 24576 is the single case built from two bits (8192 +
-    ''' 16384).
+    ''' Each stop cause is one bit, so a status with several bits set (8 + 16 = 24, for example)
+    ''' shows each of their messages. 24576 stands for two bits (8192 and 16384), either of which
+    ''' shows its message.
     ''' </summary>
     Function orgMsg(ByVal code As Integer)
         Dim msg As String
@@ -502,44 +508,44 @@ Friend Class s2_org
         If code = 0 Then            '正常終了
             msg = msg & "正常終了."
         End If
-        If code = 1 Then            'CMP１によるオートストップ
+        If code And 1 Then            'CMP１によるオートストップ
             msg = msg & "CMP1による停止."
         End If
-        If code = 2 Then            'CMP2によるオートストップ
+        If code And 2 Then            'CMP2によるオートストップ
             msg = msg & "CMP2による停止."
         End If
-        If code = 4 Then            'CMP3によるオートストップ
+        If code And 4 Then            'CMP3によるオートストップ
             msg = msg & "CMP3による停止."
         End If
-        If code = 8 Then            '+ELSによるオートストップ
+        If code And 8 Then            '+ELSによるオートストップ
             msg = msg & "+ELSによる停止."
         End If
-        If code = 16 Then           '-ELSによるオートストップ
+        If code And 16 Then           '-ELSによるオートストップ
             msg = msg & "-ELSによる停止."
         End If
-        If code = 32 Then           'SVALMによるオートストップ
+        If code And 32 Then           'SVALMによるオートストップ
             msg = msg & "SVALMによる停止."
         End If
-        If code = 64 Then           'CSTPによるオートストップ
+        If code And 64 Then           'CSTPによるオートストップ
             msg = msg & "CSTPによる停止."
         End If
-        If code = 256 Then           'DLSによるオートストップ
+        If code And 256 Then           'DLSによるオートストップ
             msg = msg & "DLSによる停止."
         End If
-        If code = 512 Then           'ハンドルパルスバッファオーバーフロー
+        If code And 512 Then           'ハンドルパルスバッファオーバーフロー
             msg = msg & "ﾊﾝﾄﾞﾙﾊﾟﾙｽﾊﾞｯﾌｧｵｰﾊﾞｰﾌﾛｰ."
         End If
-        If code = 1024 Then          '通信エラーによる停止
+        If code And 1024 Then          '通信エラーによる停止
             msg = msg & "通信ｴﾗｰによる停止."
         End If
-        If code = 4096 Then         '位置のオーバーライド失敗
+        If code And 4096 Then         '位置のオーバーライド失敗
             msg = msg & "位置のｵｰﾊﾞﾗｲﾄﾞ失敗."
         End If
-        If code = 24576 Then        '同相エラー
+        If code And 24576 Then        '同相エラー
             msg = msg & "同相ｴﾗｰ."
         End If
 
-        ' If no code matches, the empty message clears the label.
+        ' If no bit matches, the empty message clears the label.
         LblStatus.Text = msg
 
     End Function

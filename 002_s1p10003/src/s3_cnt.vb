@@ -77,12 +77,12 @@ Partial Friend Class s3_cnt
                 CntStsTmr.Enabled = False
                 Exit Sub
             End If
-            ' cntMsg matches exact values only, so a cause with several bits set, such as 8 Or 32
-            ' = 40, leaves the status text empty.
+            ' cntMsg tests each bit, so a cause with several bits set, such as 8 Or 32 = 40, shows
+            ' each of their messages.
             Call cntMsg(perr1)
-            ' 2047 covers bits 0 to 10. A cause of 1024 re-enables the start buttons, but 4096 or
-            ' 24576 only shows its message and leaves them disabled.
-            If perr1 And 2047 Then
+            ' 30719 covers every stop cause from 1 through 16384, and each re-enables the start
+            ' buttons.
+            If perr1 And 30719 Then
                 BtnPAcc.Enabled = True
                 BtnMAcc.Enabled = True
                 BtnPCst.Enabled = True
@@ -101,8 +101,10 @@ Partial Friend Class s3_cnt
             End If
             If pevent1 And 1 Then
                 ' Blocks this tick until main status bit 8 clears. DoEvents keeps the window
-                ' painting and lets other handlers, including later ticks of this timer, run
-                ' before the loop ends.
+                ' painting and lets other handlers run; the timer waits meanwhile, so no later
+                ' tick enters here, and a close during the wait ends it without using the closed
+                ' device.
+                CntStsTmr.Enabled = False
                 While mainsts1 And 8
                     erreqd = h1px_ReadMainSts(hDev, 0, 0, mainsts1)
                     If erreqd <> 0 Then
@@ -111,7 +113,9 @@ Partial Friend Class s3_cnt
                         Exit Sub
                     End If
                     System.Windows.Forms.Application.DoEvents()
+                    If hDev = -1 Then Exit Sub
                 End While
+                CntStsTmr.Enabled = True
                 ' Code 0 shows the normal-end message.
                 Call cntMsg(0)
                 BtnPAcc.Enabled = True
@@ -385,6 +389,10 @@ Partial Friend Class s3_cnt
 
         'サーボオン出力の情報取得
         erreqd = h1px_ReadOutp(hDev, 0, 0, outp1)
+        If erreqd <> 0 Then
+            Call MntErrMsg(erreqd)
+            Exit Sub
+        End If
 
         'サーボオン信号のON/OFF
         If (outp1 And (1)) Then
@@ -427,25 +435,25 @@ Partial Friend Class s3_cnt
         End If
     End Sub
     ''' <summary>
-    ''' Only an exact match writes text. 24576 is 8192 + 16384, so both bits must be set together.
+    ''' Each set bit writes its text. 24576 is 8192 + 16384, and either bit writes that text.
     ''' The return value is never assigned and callers ignore it.
     ''' </summary>
     Function cntMsg(ByVal code As Integer) As Object
         Dim msgtext1 As String
         msgtext1 = ""
         If code = 0 Then msgtext1 = msgtext1 & "正常終了."
-        If code = 1 Then msgtext1 = msgtext1 & "CMP1による停止."
-        If code = 2 Then msgtext1 = msgtext1 & "CMP2による停止."
-        If code = 4 Then msgtext1 = msgtext1 & "CMP3による停止."
-        If code = 8 Then msgtext1 = msgtext1 & "+ELSによる停止."
-        If code = 16 Then msgtext1 = msgtext1 & "-ELSによる停止."
-        If code = 32 Then msgtext1 = msgtext1 & "SVALMによる停止."
-        If code = 64 Then msgtext1 = msgtext1 & "CSTPによる停止."
-        If code = 256 Then msgtext1 = msgtext1 & "DLSによる停止."
-        If code = 512 Then msgtext1 = msgtext1 & "ﾊﾝﾄﾞﾙﾊﾟﾙｽﾊﾞｯﾌｧｵｰﾊﾞｰﾌﾛｰ."
-        If code = 1024 Then msgtext1 = msgtext1 & "通信ｴﾗｰによる停止."
-        If code = 4096 Then msgtext1 = msgtext1 & "位置のｵｰﾊﾞﾗｲﾄﾞ失敗."
-        If code = 24576 Then msgtext1 = msgtext1 & "同相ｴﾗｰ."
+        If code And 1 Then msgtext1 = msgtext1 & "CMP1による停止."
+        If code And 2 Then msgtext1 = msgtext1 & "CMP2による停止."
+        If code And 4 Then msgtext1 = msgtext1 & "CMP3による停止."
+        If code And 8 Then msgtext1 = msgtext1 & "+ELSによる停止."
+        If code And 16 Then msgtext1 = msgtext1 & "-ELSによる停止."
+        If code And 32 Then msgtext1 = msgtext1 & "SVALMによる停止."
+        If code And 64 Then msgtext1 = msgtext1 & "CSTPによる停止."
+        If code And 256 Then msgtext1 = msgtext1 & "DLSによる停止."
+        If code And 512 Then msgtext1 = msgtext1 & "ﾊﾝﾄﾞﾙﾊﾟﾙｽﾊﾞｯﾌｧｵｰﾊﾞｰﾌﾛｰ."
+        If code And 1024 Then msgtext1 = msgtext1 & "通信ｴﾗｰによる停止."
+        If code And 4096 Then msgtext1 = msgtext1 & "位置のｵｰﾊﾞﾗｲﾄﾞ失敗."
+        If code And 24576 Then msgtext1 = msgtext1 & "同相ｴﾗｰ."
         LblStatus.Text = msgtext1
     End Function
 End Class

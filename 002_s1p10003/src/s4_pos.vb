@@ -245,47 +245,46 @@ Friend Class s4_pos
     Function posMsg(ByVal code As Integer) 
         Dim MsgStr As String = ""
      
-        ' Each test is an exact match, so a code with more than one bit set (for example 8 + 32 =
-        ' 40) leaves the status text empty.
+        ' Each stop cause is one bit, so a code with several bits set (for example 8 + 32 = 40)
+        ' shows each of their messages.
         If (code = 0) Then
             MsgStr = MsgStr & ("正常終了.")
         End If
-        If (code = 1) Then
+        If (code And 1) Then
             MsgStr = MsgStr & ("CMP1による停止.")
         End If
-        If (code = 2) Then
+        If (code And 2) Then
             MsgStr = MsgStr & ("CMP2による停止.")
         End If
-        If (code = 4) Then
+        If (code And 4) Then
             MsgStr = MsgStr & ("CMP3による停止.")
         End If
-        If (code = 8) Then
+        If (code And 8) Then
             MsgStr = MsgStr & ("+ELSによる停止.")
         End If
-        If (code = 16) Then
+        If (code And 16) Then
             MsgStr = MsgStr & ("-ELSによる停止.")
         End If
-        If (code = 32) Then
+        If (code And 32) Then
             MsgStr = MsgStr & ("SVALMによる停止.")
         End If
-        If (code = 64) Then
+        If (code And 64) Then
             MsgStr = MsgStr & ("CSTPによる停止.")
         End If
-        If (code = 256) Then
+        If (code And 256) Then
             MsgStr = MsgStr & ("DLSによる停止.")
         End If
-        If (code = 512) Then
+        If (code And 512) Then
             MsgStr = MsgStr & ("ﾊﾝﾄﾞﾙﾊﾟﾙｽﾊﾞｯﾌｧｵｰﾊﾞｰﾌﾛｰ.")
         End If
-        If (code = 1024) Then
+        If (code And 1024) Then
             MsgStr = MsgStr & ("通信ｴﾗｰによる停止.")
         End If
-        If (code = 4096) Then
+        If (code And 4096) Then
             MsgStr = MsgStr & ("位置のｵｰﾊﾞﾗｲﾄﾞ失敗.")
         End If
-        ' 24576 is 8192 + 16384, so this message appears only when both of those bits are set
-        ' together.
-        If (code = 24576) Then
+        ' 24576 is 8192 + 16384, and either of those bits shows this message.
+        If (code And 24576) Then
             MsgStr = MsgStr & ("同相ｴﾗｰ.")
         End If
         LblStatus.Text = MsgStr
@@ -321,9 +320,9 @@ Friend Class s4_pos
 				Exit Sub
 			End If
 			Call posMsg(ErrSts)
-			' 2047 covers bits 1 through 1024, so a stop code of 4096 or 24576, or a normal end of
-			' 0, shows its message but leaves both start buttons disabled.
-			If (ErrSts And 2047) Then
+			' 30719 covers every stop cause from 1 through 16384; an error status of 0 shows the
+			' normal-end message but leaves both start buttons disabled.
+			If (ErrSts And 30719) Then
                 BtnAPos.Enabled = True
                 BtnCPos.Enabled = True
 			End If
@@ -340,6 +339,9 @@ Friend Class s4_pos
 			End If
 			If (EvSts And 1) = 1 Then
 				'  定速位置決め完了を確認する
+				' The timer waits while this polls, so no tick runs this handler again inside
+				' DoEvents; a close during the wait ends it without using the closed device.
+				PosStsTmr.Enabled = False
 				Do Until (Status And 8) = 0
 					ErrCode = h1px_ReadMainSts(hDev, 0, 0, Status)
 					If ErrCode Then
@@ -348,7 +350,9 @@ Friend Class s4_pos
 						Exit Sub
 					End If
 					System.Windows.Forms.Application.DoEvents()
+					If hDev = -1 Then Exit Sub
 				Loop
+				PosStsTmr.Enabled = True
 
 				Call posMsg(0)
 

@@ -90,9 +90,9 @@ Friend Class s5_mlt
 							Exit Sub
 						End If
 						' The code passed to mltMsg is the whole error word, not the masked
-						' one. mltMsg matches exact values only, so a word with two or more
-						' bits set leaves the status text empty.
-						If sError(i) And &H7FF Then
+						' one. mltMsg tests each bit, so a word with two or more bits set
+						' shows each of their messages.
+						If sError(i) And &H77FF Then
 							Call mltMsg(CInt(sError(i)), i)
 							' Bit i of gSts marks axis i as finished. Pow gives 1 for axis 0
 							' and 2 for axis 1, and once both are set (3) Start is enabled
@@ -109,8 +109,10 @@ Friend Class s5_mlt
 							Exit Sub
 						End If
 						' DoEvents lets other queued messages run before this wait ends,
-						' including further Tick and button events, so this handler can be
-						' entered again while it is still waiting for bit &H8 to clear.
+						' such as button events; the timer waits meanwhile, so no tick enters
+						' this handler again, and a close during the wait ends it without
+						' using the closed device.
+						MltStsTmr.Enabled = False
 						Do While wStp(i) And &H8
 							Rtn = h1pxl1a.h1px_ReadMainSts(hDev, 0, gMid(i), wStp(i))
 							If Rtn <> 0 Then
@@ -119,7 +121,9 @@ Friend Class s5_mlt
 								Exit Sub
 							End If
                                System.Windows.Forms.Application.DoEvents()
+							If hDev = -1 Then Exit Sub
 						Loop 
+						MltStsTmr.Enabled = True
 						gSts = gSts Or Math.Pow(2, i)
 						' This runs after any error text was written for the same axis, so a
 						' normal-end event replaces that text.
@@ -156,13 +160,13 @@ Friend Class s5_mlt
 					End If
 					
 					If wStp(i) And &H4 Then
-						Rtn = Rtn Or h1pxl1a.h1px_ReadErrorSts(hDev, 0, gMid(0), sError(i))
+						Rtn = Rtn Or h1pxl1a.h1px_ReadErrorSts(hDev, 0, gMid(i), sError(i))
 						If Rtn <> 0 Then
                                MntErrMsg(Rtn)
 							MltStsTmr.Enabled = False
 							Exit Sub
 						End If
-						If sError(i) And &H7FF Then
+						If sError(i) And &H77FF Then
 							Call mltMsg(CInt(sError(i)), i)
 							gSts = gSts Or Math.Pow(2, i)
 						End If
@@ -175,6 +179,7 @@ Friend Class s5_mlt
 							MltStsTmr.Enabled = False
 							Exit Sub
 						End If
+						MltStsTmr.Enabled = False
 						Do While wStp(i) And &H8
 							Rtn = h1pxl1a.h1px_ReadMainSts(hDev, 0, gMid(i), wStp(i))
 							If Rtn <> 0 Then
@@ -183,7 +188,9 @@ Friend Class s5_mlt
 								Exit Sub
 							End If
                                System.Windows.Forms.Application.DoEvents()
+							If hDev = -1 Then Exit Sub
 						Loop 
+						MltStsTmr.Enabled = True
 						gSts = gSts Or Math.Pow(2, i)
 						If sEvent(i) And 1 Then
 							Call mltMsg(0, i)
@@ -632,8 +639,9 @@ Friend Class s5_mlt
        End Function
 	
 	''' <summary>
-	''' Turns a stop code into text for the status label of axis wAx. Codes not listed give an
-	''' empty text, and wAx values other than 0 and 1 change nothing.
+	''' Turns a stop code into text for the status label of axis wAx, a message for each bit set.
+	''' Codes with no listed bit give an empty text, and wAx values other than 0 and 1 change
+	''' nothing.
 	''' </summary>
 	Function mltMsg(code As Integer, wAx As Short)
 		
@@ -645,51 +653,51 @@ Friend Class s5_mlt
 			msg = msg & "正常終了."
 		End If
 		
-		If code = 1 Then
+		If code And 1 Then
 			msg = msg & "CMP1による停止."
 		End If
 		
-		If code = 2 Then
+		If code And 2 Then
 			msg = msg & "CMP2による停止."
 		End If
 		
-		If code = 4 Then
+		If code And 4 Then
 			msg = msg & "CMP3による停止."
 		End If
 		
-		If code = 8 Then
+		If code And 8 Then
 			msg = msg & "+ELSによる停止."
 		End If
 		
-		If code = 16 Then
+		If code And 16 Then
 			msg = msg & "-ELSによる停止."
 		End If
 		
-		If code = 32 Then
+		If code And 32 Then
 			msg = msg & "SVALMによる停止."
 		End If
 		
-		If code = 64 Then
+		If code And 64 Then
 			msg = msg & "CSTPによる停止."
 		End If
 		
-		If code = 256 Then
+		If code And 256 Then
 			msg = msg & "DLSによる停止."
 		End If
 		
-		If code = 512 Then
+		If code And 512 Then
 			msg = msg & "ﾊﾝﾄﾞﾙﾊﾟﾙｽﾊﾞｯﾌｧｵｰﾊﾞｰﾌﾛｰ."
 		End If
 		
-		If code = 1024 Then
+		If code And 1024 Then
 			msg = msg & "通信ｴﾗｰによる停止."
 		End If
 		
-		If code = 4096 Then
+		If code And 4096 Then
 			msg = msg & "位置のｵｰﾊﾞﾗｲﾄﾞ失敗."
 		End If
 		
-		If code = 24576 Then
+		If code And 24576 Then
 			msg = msg & "同相ｴﾗｰ."
 		End If
 		
