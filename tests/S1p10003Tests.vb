@@ -5,6 +5,9 @@ Imports s1p10003
 Public Class MotionScreenTests
     Implements IDisposable
 
+    ''' <summary>The stand-in's own call: stops a moving axis by a fault with the given error cause.</summary>
+    Private Declare Function sim_StopByError Lib "hmct110.dll" (ByVal hDev As Integer, ByVal wLine As Short, ByVal wMid As Short, ByVal cause As Integer) As Integer
+
     Public Sub New()
         Dim menu As New s0_menu()
         menu.Show()
@@ -166,6 +169,11 @@ Public Class MotionScreenTests
         Pump(200)
         pos.BtnDstp.PerformClick()
         Assert.True(PumpUntil(Function() pos.BtnAPos.Enabled))
+        pos.BtnAPos.PerformClick()
+        Pump(200)
+        sim_StopByError(hDev, 0, 0, 4096)
+        Assert.True(PumpUntil(Function() pos.BtnAPos.Enabled AndAlso pos.BtnCPos.Enabled))
+        Assert.Equal("位置のｵｰﾊﾞﾗｲﾄﾞ失敗.", pos.LblStatus.Text)
         pos.BtnClr.PerformClick()
         Pump(200)
         Assert.Equal("0", pos.LblCtr.Text)
@@ -240,6 +248,7 @@ Public Class MotionLibraryTests
         Assert.Equal(256, h1px_SetEls(h, 0, 64, 0, 0))
         Assert.Equal(256, h1px_WritCtr(h, 0, 0, 32768, 3))
         Assert.Equal(256, h1px_MvAccStart(h, 0, 0, 134217728))
+        Assert.Equal(256, h1px_CalAccRate(value, 26, 100000, 1, 0, 0))
         Assert.Equal(256, h1px_ReadCtr(h, 0, 0, 0, value))
         Assert.Equal(-1, value)
         Assert.Equal(256, h1px_InitMotionModule(h, 0, 2))
@@ -265,15 +274,21 @@ Public Class MotionLibraryTests
     End Sub
 
     <Fact>
-    Public Sub SetGroupWritesTheInvertedGroupIntoPortBits4To6()
+    Public Sub SetGroupWritesTheInvertedGroupIntoPortBits4To6AndKeepsTheServo()
         Dim port As Byte
+        h1px_SvOn(h, 0, 0)
         Assert.Equal(0, h1px_SetGroup(h, 0, 0, 1))
         mct110_rPclPort(h, 0, 0, port)
-        Assert.Equal(&HE0, port)
+        Assert.Equal(&HE1, port)
         Assert.Equal(0, h1px_SetGroup(h, 0, 0, 0))
         mct110_rPclPort(h, 0, 0, port)
-        Assert.Equal(&HF0, port)
+        Assert.Equal(&HF1, port)
         Assert.Equal(256, h1px_SetGroup(h, 0, 0, 9))
+    End Sub
+
+    <Fact>
+    Public Sub ErrorMessageNamesOnlyTheCommunicationErrorNumberGiven()
+        Assert.Equal(vbCrLf & "無効なﾊﾝﾄﾞﾙ." & vbCrLf & "ﾛｰｶﾙ無応答.", MessageShownBy(Sub() MntErrMsg(NO_RESPONCE Or 8)))
     End Sub
 
     <Fact>

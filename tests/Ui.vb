@@ -38,6 +38,23 @@ Friend Module Ui
         Return True
     End Function
 
+    ''' <summary>Runs the action, closes the message box it shows and returns that box's text.</summary>
+    Function MessageShownBy(ByVal action As Action) As String
+        Dim text As String = Nothing
+        Using timer As New System.Windows.Forms.Timer With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       Dim box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                                       If box Is Nothing Then Return
+                                       timer.Stop()
+                                       text = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
+                                       box.Close()
+                                   End Sub
+            timer.Start()
+            action()
+        End Using
+        Return text
+    End Function
+
     Function Newest(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
