@@ -356,13 +356,13 @@ Friend Class s5_mlt
 	
 	Private Sub s5_mlt_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
 		
-		Dim s0_menu As s0_menu
-		s0_menu = New s0_menu
+		Dim menu As s0_menu
+		menu = New s0_menu
 		' The timer is stopped before EndDev so that no tick polls the board after it is
 		' released.
 		MltStsTmr.Enabled = False
            EndDev()
-           s0_menu.Show()
+           menu.Show()
 
        End Sub
 

@@ -60,10 +60,10 @@ Partial Friend Class s1_dev
 		
 		eventArgs.Cancel = Cancel
 	End Sub
-	Private Sub s1_dFormev_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
+	Private Sub s1_dev_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
 		
-		Dim s0_menu_Renamed As s0_menu
-		s0_menu_Renamed = New s0_menu
+		Dim menu As s0_menu
+		menu = New s0_menu
 		
 		' A board still open when the form closes is closed before the menu is shown.
 		If hDev <> -1 Then
@@ -71,13 +71,13 @@ Partial Friend Class s1_dev
 			retsts = h1px_DevClose(hDev)
 		End If
 		
-		s0_menu_Renamed.Show()
+		menu.Show()
 	End Sub
 	
 	' /*---- ボタン処理 ---------------------------------------------------------*/
 	
 	Private Sub BtnDevInf_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnDevInf.Click
-		Dim retsts, ret As Integer
+		Dim retsts, i As Integer
 		
 		retsts = 0
 		retsts = h1px_GetDevInfo(g_cnt, gHmct110Info(0))
@@ -90,13 +90,13 @@ Partial Friend Class s1_dev
 		CmbAdr.Items.Clear()
 		' The list order matches gHmct110Info, so CmbAdr.SelectedIndex can index that array
 		' directly.
-		For ret = 0 To g_cnt - 1
+		For i = 0 To g_cnt - 1
 			' A nonzero dwAddressSpace means I/O space and zero means memory, the same rule used
 			' for the device details.
-			If gHmct110Info(CShort(ret)).dwAddressSpace Then
-				CmbAdr.Items.Add("I/O:" & Hex(gHmct110Info(CShort(ret)).dwBaseAddress)) 
+			If gHmct110Info(i).dwAddressSpace Then
+				CmbAdr.Items.Add("I/O:" & Hex(gHmct110Info(i).dwBaseAddress)) 
 			Else 
-				CmbAdr.Items.Add("MEM:" & Hex(gHmct110Info(CShort(ret)).dwBaseAddress)) 
+				CmbAdr.Items.Add("MEM:" & Hex(gHmct110Info(i).dwBaseAddress)) 
 			End If
 		Next 
 		' Item(0) needs at least one entry, so g_cnt must be 1 or more here.
