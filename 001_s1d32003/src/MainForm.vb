@@ -422,9 +422,10 @@ Friend Class MainForm
         If ret Then
             ctl_enbl(False)
             
-            ' The per-module error list is built only when bit &H80000 is in the combined result.
-            ' Any other nonzero value disables the controls and stops the timer without a message.
-            If (ret And &H80000) Then
+            ' The per-module error list is built only when COM_OTHER_ERROR is in the combined
+            ' result. Any other nonzero value disables the controls and stops the timer without a
+            ' message.
+            If (ret And COM_OTHER_ERROR) Then
                 Dim errMsg As String = "ｻｲｸﾘｯｸ通信ｴﾗｰ"
                 Dim data_Renamed As Short
                 For lp As Short = 0 To 4 - 1
@@ -632,9 +633,9 @@ Friend Class MainForm
 		If stat And &H8 Then
 			'/* ｼｽﾃﾑ状態レジスタのｴﾗｰフラグをクリア */
 			ret = mct110_wCenCmd(hDev, 0, &H3100)
-			' Or-ing &H10000 makes ret nonzero whatever wCenCmd returned, so a set status error
-			' flag always reaches the caller as an error.
-			ret = ret Or &H10000
+			' Or-ing CYC_COM_ERROR makes ret nonzero whatever wCenCmd returned, so a set status
+			' error flag always reaches the caller as an error.
+			ret = ret Or CYC_COM_ERROR
 			If ret Then
 				read_dio = ret
 			End If

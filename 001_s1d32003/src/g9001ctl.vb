@@ -34,17 +34,17 @@ Module g9001ctl
 				Exit Function
 			End If
 			If (w And &H10S) <> 0 Then
-				m_strt_sys = &H40000
+				m_strt_sys = DATA_COM_ERROR
 				Exit Function
 			ElseIf (w And &H40S) <> 0 Then 
-				m_strt_sys = &H400000
+				m_strt_sys = ILL_ACCESS_COM
 				Exit Function
 			Else
 				System.Windows.Forms.Application.DoEvents()
 				wCount = wCount - 1
 			End If
 			If wCount = 0 Then
-				m_strt_sys = &H80000
+				m_strt_sys = COM_OTHER_ERROR
 				Exit Function
 			End If
 		Loop 
@@ -77,7 +77,7 @@ Module g9001ctl
 				' Error bit 3 sends the cycle stop command &H3100 before returning CYC_COM_ERROR.
 				' The code from that stop command is discarded.
 				rc = mct110_wCenCmd(hDev, 0, &H3100S)
-				m_strt_cyc = &H10000
+				m_strt_cyc = CYC_COM_ERROR
 				Exit Function
 			ElseIf (w And &H40S) <> 0 Then 
 				rc = mct110_rCenIsts(hDev, 0, w1)
@@ -91,10 +91,10 @@ Module g9001ctl
 				If (w1 And &HF000S) = &H1000S Then
 					Exit Do
 				ElseIf (w1 And &HF000S) = &H3000S Then 
-					m_strt_cyc = &H400000
+					m_strt_cyc = ILL_ACCESS_COM
 					Exit Function
 				ElseIf (w1 And &HF000S) = &H4000S Then 
-					m_strt_cyc = &H800000
+					m_strt_cyc = SEND_DATA_NONUSE
 					Exit Function
 				End If
 			Else
@@ -102,7 +102,7 @@ Module g9001ctl
 				wCount = wCount - 1
 			End If
 			If wCount = 0 Then
-				m_strt_cyc = &H80000
+				m_strt_cyc = COM_OTHER_ERROR
 				Exit Function
 			End If
 		Loop 
@@ -146,11 +146,11 @@ Module g9001ctl
 				' wins over bit 3.
 				wCount = wCount - 1
 				If wCount = 0 Then
-					m_stop_cyc = &H80000
+					m_stop_cyc = COM_OTHER_ERROR
 					Exit Function
 				End If
 				If (w And &H8S) <> 0 Then
-					m_stop_cyc = &H10000
+					m_stop_cyc = CYC_COM_ERROR
 					Exit Function
 				End If
 			Loop 

@@ -4,9 +4,7 @@ Module h1pxl1a
     '----- Return Status LSI -----
     Public Const MODULE_OVERCOUNT As Integer = &H100000        'ČÍň˙äH=20
     ''' <summary>
-    ''' SetClr also uses MODULE_OVERCOUNT and NO_LOCAL as ENV1 bit masks, so changing these values
-    ''' changes what SetClr writes. Each status constant is a single bit, so several can be ORed
-    ''' into one return value.
+    ''' Each status constant is a single bit, so several can be ORed into one return value.
     ''' </summary>
     Public Const NO_LOCAL As Integer = &H200000                'ČÍň˙äH=21
     Public Const ILL_ACCESS_COM As Integer = &H400000          'ČÍň˙äH=22
@@ -19,8 +17,7 @@ Module h1pxl1a
     '-- Center board dependent Register Address --
     Public Const GRPRST As Short = 8196S                       '2004H
     ''' <summary>
-    ''' Central board command codes sent through mct110_wCenCmd. The group functions send &amp;H2001
-    ''' and &amp;H2002 as literals, not through these constants.
+    ''' Central board command codes sent through mct110_wCenCmd.
     ''' </summary>
     Public Const GRPSTA As Short = 8193S                       '2001H
     Public Const GRPSTP As Short = 8194S                       '2002H
@@ -203,7 +200,7 @@ Module h1pxl1a
     '------------------------------------------------------------------------------
     Public Function h1px_GetDevInfo(ByRef HpcNum As Integer, ByRef MctInfo As HMCT110INFO) As Integer
         ' Reports the number of master boards in HpcNum and fills MctInfo. A count of 0, or of 16
-        ' or more, returns 256 and leaves HpcNum unchanged.
+        ' or more, returns ILLEGAL_PARAM and leaves HpcNum unchanged.
         Dim RtCode As Integer                 'Return Code
         Dim lpInfoCnt As Integer
 
@@ -215,7 +212,7 @@ Module h1pxl1a
 
         'Check installed number of board.
         If ((lpInfoCnt = 0) Or (16 <= lpInfoCnt)) Then
-            h1px_GetDevInfo = 256
+            h1px_GetDevInfo = ILLEGAL_PARAM
             Exit Function
         End If
 
@@ -262,7 +259,7 @@ Module h1pxl1a
         hDeviceID = lMid
 
         '-- Master cancel --
-        RtCode = mct110_wCenCmd(lMid, NOP, &H100S)
+        RtCode = mct110_wCenCmd(lMid, 0S, &H100S)
         If (RtCode <> 0) Then
             h1px_DevOpen = (RtCode Or LINE1_ERROR Or mct110_CloseMstBrd(lMid))
             Exit Function
@@ -272,7 +269,7 @@ Module h1pxl1a
         Sleep(100)
 
         '-- Check emergency stop state --
-        RtCode = mct110_wCenCmd(lMid, NOP, &H1000S)
+        RtCode = mct110_wCenCmd(lMid, 0S, &H1000S)
         If (RtCode <> 0) Then
             h1px_DevOpen = (RtCode Or LINE1_ERROR Or mct110_CloseMstBrd(lMid))
             Exit Function
@@ -284,18 +281,18 @@ Module h1pxl1a
         uiCnt = 1000S
 
         ' Each pass sleeps at least 1 ms, so the 1000-pass limit gives up after at least about one
-        ' second and returns &H80000.
+        ' second and returns COM_OTHER_ERROR.
         Do While ((wStp And 1S) = 0S)
-            RtCode = mct110_rCenMsts(lMid, NOP, wStp)
+            RtCode = mct110_rCenMsts(lMid, 0S, wStp)
             If (RtCode <> 0) Then
                 h1px_DevOpen = (RtCode Or LINE1_ERROR Or mct110_CloseMstBrd(lMid))
                 Exit Function
             End If
 
-            ' Bit 4 (value 16) returns &H80000, the same code as the timeout below, so the
+            ' Bit 4 (value 16) returns COM_OTHER_ERROR, the same code as the timeout below, so the
             ' returned value alone does not tell the two cases apart.
             If (wStp And 16S) Then
-                h1px_DevOpen = (&H80000 Or LINE1_ERROR Or mct110_CloseMstBrd(lMid))
+                h1px_DevOpen = (COM_OTHER_ERROR Or LINE1_ERROR Or mct110_CloseMstBrd(lMid))
                 Exit Function
             End If
 
@@ -312,13 +309,13 @@ Module h1pxl1a
             Application.DoEvents()
             uiCnt -= 1
             If (uiCnt = 0S) Then
-                h1px_DevOpen = (&H80000 Or LINE1_ERROR Or mct110_CloseMstBrd(lMid))
+                h1px_DevOpen = (COM_OTHER_ERROR Or LINE1_ERROR Or mct110_CloseMstBrd(lMid))
                 Exit Function
             End If
         Loop
 
         '-- Initialize module --
-        RtCode = mct110_wCenCmd(lMid, NOP, &H3000S)
+        RtCode = mct110_wCenCmd(lMid, 0S, &H3000S)
         If (RtCode <> 0) Then
             h1px_DevOpen = (RtCode Or LINE1_ERROR Or mct110_CloseMstBrd(lMid))
             Exit Function
@@ -331,7 +328,7 @@ Module h1pxl1a
 
         ' Waits for bit 12 (value 4096) of the central status after the &H3000 initialise command.
         Do While ((wStp And 4096) = 0S)
-            RtCode = mct110_rCenMsts(lMid, NOP, wStp)
+            RtCode = mct110_rCenMsts(lMid, 0S, wStp)
             If (RtCode <> 0) Then
                 h1px_DevOpen = (RtCode Or LINE1_ERROR Or mct110_CloseMstBrd(lMid))
                 Exit Function
@@ -340,15 +337,14 @@ Module h1pxl1a
             Sleep(1)
             Application.DoEvents()
 
-            ' INTRS is used here only as the bit mask 8. When that bit is set, initialisation
-            ' fails with &H10000.
-            If (wStp And INTRS) Then
-                h1px_DevOpen = (&H10000 Or LINE1_ERROR Or mct110_CloseMstBrd(lMid))
+            ' When bit 3 (value 8) is set, initialisation fails with CYC_COM_ERROR.
+            If (wStp And 8S) Then
+                h1px_DevOpen = (CYC_COM_ERROR Or LINE1_ERROR Or mct110_CloseMstBrd(lMid))
                 Exit Function
             End If
 
             If (wStp And 64S) Then
-                RtCode = mct110_rCenIsts(lMid, NOP, wIre)
+                RtCode = mct110_rCenIsts(lMid, 0S, wIre)
                 If (RtCode <> 0) Then
                     h1px_DevOpen = (RtCode Or LINE1_ERROR Or mct110_CloseMstBrd(lMid))
                     Exit Function
@@ -371,7 +367,7 @@ Module h1pxl1a
                 Application.DoEvents()
                 uiCnt -= 1
                 If (uiCnt = 0S) Then
-                    h1px_DevOpen = (&H80000 Or LINE1_ERROR Or mct110_CloseMstBrd(lMid))
+                    h1px_DevOpen = (COM_OTHER_ERROR Or LINE1_ERROR Or mct110_CloseMstBrd(lMid))
                     Exit Function
                 End If
             End If
@@ -382,7 +378,7 @@ Module h1pxl1a
         ' Counts the addresses whose filter byte has bit 7 set. More than 32 fails with
         ' MODULE_OVERCOUNT before any module register is written.
         For sMtn = 0S To 63S
-            RtCode = mct110_rLclInfo(lMid, NOP, sMtn, byFil)
+            RtCode = mct110_rLclInfo(lMid, 0S, sMtn, byFil)
             If (RtCode <> 0) Then
                 h1px_DevOpen = (RtCode Or LINE1_ERROR Or mct110_CloseMstBrd(lMid))
                 Exit Function
@@ -396,12 +392,12 @@ Module h1pxl1a
             End If
         Next sMtn
 
-        ' All 64 addresses are initialised whether or not a module was counted there. A 256 result
-        ' is accepted; any other non-zero result closes the board.
+        ' All 64 addresses are initialised whether or not a module was counted there. An
+        ' ILLEGAL_PARAM result is accepted; any other non-zero result closes the board.
         For sMtn = 0S To 63S
             '-- Initialize register --
             RtCode = h1px_InitMotionModule(lMid, 0S, sMtn)
-            If ((RtCode <> 0) AndAlso (RtCode <> 256)) Then
+            If ((RtCode <> 0) AndAlso (RtCode <> ILLEGAL_PARAM)) Then
                 h1px_DevOpen = (RtCode Or LINE1_ERROR Or mct110_CloseMstBrd(lMid))
                 Exit Function
             End If
@@ -464,7 +460,7 @@ Module h1pxl1a
 
                     If (wIre And 8S) Then
                         'Emergency stop(Center).
-                        RtCode = (&H10000 Or CLng(LINE1_ERROR * (2 ^ (sMtn))))
+                        RtCode = (CYC_COM_ERROR Or CLng(LINE1_ERROR * (2 ^ (sMtn))))
                         Exit For 		'Status: Error
                     End If
                 Loop
@@ -492,12 +488,12 @@ Module h1pxl1a
 
         '--- Motion module filter check ----------------
         If (wLine > 1S) Then
-            h1px_InitMotionModule = 256                 'Board number error.
+            h1px_InitMotionModule = ILLEGAL_PARAM                 'Board number error.
             Exit Function
         End If
 
         If (wMid > 63S) Then
-            h1px_InitMotionModule = 256                 'Module number error.
+            h1px_InitMotionModule = ILLEGAL_PARAM                 'Module number error.
             Exit Function
         End If
 
@@ -567,7 +563,7 @@ Module h1pxl1a
                 Exit Function
             End If
         Else                                			'Filter other.
-            h1px_InitMotionModule = 256             'Module number error.
+            h1px_InitMotionModule = ILLEGAL_PARAM             'Module number error.
             Exit Function
         End If		 		'Check filter end.
 
@@ -590,12 +586,12 @@ Module h1pxl1a
 
         '-- Parameter check --
         If (wMid > 63S) Then
-            h1px_SetOrgMode = 256
+            h1px_SetOrgMode = ILLEGAL_PARAM
             Exit Function
         End If
 
         If (wMode > 12S) Then
-            h1px_SetOrgMode = 256
+            h1px_SetOrgMode = ILLEGAL_PARAM
             Exit Function
         End If
 
@@ -642,17 +638,17 @@ Module h1pxl1a
 
         '-- Input parameter check --
         If (wMid > 63S) Then
-            h1px_SetEls = 256 							'Error: Illegal parameter
+            h1px_SetEls = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
         If (wPol > 1S) Then
-            h1px_SetEls = 256 							'Error: Illegal parameter
+            h1px_SetEls = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
         If (wStop > 1S) Then
-            h1px_SetEls = 256 							'Error: Illegal parameter
+            h1px_SetEls = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
@@ -714,12 +710,12 @@ Module h1pxl1a
 
         '-- input parameter check --
         If (wMid > 63S) Then
-            h1px_SetOls = 256 							'Error: Illegal parameter
+            h1px_SetOls = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
         If (wPol > 1S) Then
-            h1px_SetOls = 256 							'Error: Illegal parameter
+            h1px_SetOls = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
@@ -762,27 +758,27 @@ Module h1pxl1a
 
         '-- input parameter check --
         If (wMid > 63S) Then
-            h1px_SetDls = 256 							'Error: Illegal parameter
+            h1px_SetDls = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
         If (wEnbl > 1S) Then
-            h1px_SetDls = 256 							'Error: Illegal parameter
+            h1px_SetDls = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
         If (wPol > 1S) Then
-            h1px_SetDls = 256 							'Error: Illegal parameter
+            h1px_SetDls = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
         If (wStop > 1S) Then
-            h1px_SetDls = 256 							'Error: Illegal parameter
+            h1px_SetDls = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
         If (wLtc > 1S) Then
-            h1px_SetDls = 256 							'Error: Illegal parameter
+            h1px_SetDls = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
@@ -858,12 +854,12 @@ Module h1pxl1a
 
         '-- Input parameter check --
         If (wMid > 63S) Then
-            h1px_SetLtc = 256 							'Error: Illegal parameter
+            h1px_SetLtc = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
         If (wPol > 1S) Then
-            h1px_SetLtc = 256 							'Error: Illegal parameter
+            h1px_SetLtc = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
@@ -903,17 +899,17 @@ Module h1pxl1a
 
         '-- Input parameter check --
         If (wMid > 63S) Then
-            h1px_SetClr = 256 							'Error: Illegal parameter
+            h1px_SetClr = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
         If (wPol > 3S) Then
-            h1px_SetClr = 256 							'Error: Illegal parameter
+            h1px_SetClr = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
         If (wCtr > 7S) Then
-            h1px_SetClr = 256 							'Error: Illegal parameter
+            h1px_SetClr = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
@@ -938,14 +934,13 @@ Module h1pxl1a
             Case 0S
                 '' Polarity unchange.
             Case 1S
-                ' MODULE_OVERCOUNT (&H100000) and NO_LOCAL (&H200000) act here as the bit 20 and
-                ' bit 21 masks that &HFFCFFFFF cleared above. wPol 3 sets both bits and wPol 0
-                ' leaves both clear.
-                uiMot = (uiMot Or (MODULE_OVERCOUNT))          '2.Logicphaseon command
+                ' &H100000 and &H200000 are the bit 20 and bit 21 masks that &HFFCFFFFF cleared
+                ' above. wPol 3 sets both bits and wPol 0 leaves both clear.
+                uiMot = (uiMot Or (&H100000))          '2.Set bit 20.
             Case 2S
-                uiMot = (uiMot Or (NO_LOCAL))            '3.Length phaseon command
+                uiMot = (uiMot Or (&H200000))            '3.Set bit 21.
             Case 3S
-                uiMot = (uiMot Or (MODULE_OVERCOUNT Or NO_LOCAL))    '4.service interruption in command
+                uiMot = (uiMot Or (&H100000 Or &H200000))    '4.Set bits 20 and 21.
         End Select
 
         ' Set CLR input register.
@@ -985,22 +980,22 @@ Module h1pxl1a
 
         '-- input parameter check --
         If (wMid > 63S) Then
-            h1px_SetCmp = 256 							'Error: Illegal parameter
+            h1px_SetCmp = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
         If (wCtr > 2S) Then
-            h1px_SetCmp = 256 							'Error: Illegal parameter
+            h1px_SetCmp = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
         If (wCon > 5S) Then
-            h1px_SetCmp = 256		 					'Error: Illegal parameter
+            h1px_SetCmp = ILLEGAL_PARAM		 					'Error: Illegal parameter
             Exit Function
         End If
 
         If (wIndex > 1) Then
-            h1px_SetCmp = 256 							'Error: Illegal parameter
+            h1px_SetCmp = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1009,17 +1004,17 @@ Module h1pxl1a
 
             '' Error check.
             If (wCtr <> 2S) Then
-                h1px_SetCmp = 256 						'Error: Illegal parameter
+                h1px_SetCmp = ILLEGAL_PARAM 						'Error: Illegal parameter
                 Exit Function
             End If
 
             If ((lCmp < 0S) Or (lCmp > 32767S)) Then
-                h1px_SetCmp = 256 						'Error: Illegal parameter
+                h1px_SetCmp = ILLEGAL_PARAM 						'Error: Illegal parameter
                 Exit Function
             End If
 
             If (wCon > 3S) Then
-                h1px_SetCmp = 256 						'Error: Illegal parameter
+                h1px_SetCmp = ILLEGAL_PARAM 						'Error: Illegal parameter
                 Exit Function
             End If
 
@@ -1028,13 +1023,13 @@ Module h1pxl1a
             '' Error check.
             If (wCtr = 2S) Then
                 If ((lCmp < 0S) Or (lCmp > 32767S)) Then
-                    h1px_SetCmp = 256 					'Error: Illegal parameter
+                    h1px_SetCmp = ILLEGAL_PARAM 					'Error: Illegal parameter
                     Exit Function
                 End If
             Else
                 ' This is the 28-bit signed range, -2 ^ 27 to 2 ^ 27 - 1.
                 If ((lCmp < -134217728) Or (lCmp > 134217727)) Then
-                    h1px_SetCmp = 256 					'Error: Illegal parameter
+                    h1px_SetCmp = ILLEGAL_PARAM 					'Error: Illegal parameter
                     Exit Function
                 End If
             End If
@@ -1095,17 +1090,17 @@ Module h1pxl1a
 
         '-- Input parameter check --
         If (wMid > 63S) Then
-            h1px_SetEz = 256 							'Error: Illegal parameter
+            h1px_SetEz = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
         If (wCount > 15S) Then
-            h1px_SetEz = 256 							'Error: Illegal parameter
+            h1px_SetEz = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
         If (wPol > 1S) Then
-            h1px_SetEz = 256 							'Error: Illegal parameter
+            h1px_SetEz = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1163,17 +1158,17 @@ Module h1pxl1a
 
         '-- Input parameter check --
         If (wMid > 63S) Then
-            h1px_SetInpos = 256 						'Error: Illegal parameter
+            h1px_SetInpos = ILLEGAL_PARAM 						'Error: Illegal parameter
             Exit Function
         End If
 
         If (wEnbl > 1S) Then
-            h1px_SetInpos = 256 						'Error: Illegal parameter
+            h1px_SetInpos = ILLEGAL_PARAM 						'Error: Illegal parameter
             Exit Function
         End If
 
         If (wPol > 1S) Then
-            h1px_SetInpos = 256 						'Error: Illegal parameter
+            h1px_SetInpos = ILLEGAL_PARAM 						'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1234,17 +1229,17 @@ Module h1pxl1a
 
         '-- Input parameter check --
         If (wMid > 63S) Then
-            h1px_SetSvAlm = 256 						'Error: Illegal parameter
+            h1px_SetSvAlm = ILLEGAL_PARAM 						'Error: Illegal parameter
             Exit Function
         End If
 
         If (wPol > 1S) Then
-            h1px_SetSvAlm = 256 						'Error: Illegal parameter
+            h1px_SetSvAlm = ILLEGAL_PARAM 						'Error: Illegal parameter
             Exit Function
         End If
 
         If (wStop > 1S) Then
-            h1px_SetSvAlm = 256 						'Error: Illegal parameter
+            h1px_SetSvAlm = ILLEGAL_PARAM 						'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1290,12 +1285,12 @@ Module h1pxl1a
 
         '-- Input parameter check --
         If (wMid > 63S) Then
-            h1px_SetSvCtrCl = 256 						'Error: Illegal parameter
+            h1px_SetSvCtrCl = ILLEGAL_PARAM 						'Error: Illegal parameter
             Exit Function
         End If
 
         If (wEnbl > 3S) Then
-            h1px_SetSvCtrCl = 256 						'Error: Illegal parameter
+            h1px_SetSvCtrCl = ILLEGAL_PARAM 						'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1338,12 +1333,12 @@ Module h1pxl1a
         RtCode = 0
 
         If (wMid > 63S) Then
-            h1px_SetSvRdy = 256 						'Error: Illegal parameter
+            h1px_SetSvRdy = ILLEGAL_PARAM 						'Error: Illegal parameter
             Exit Function
         End If
 
         If (wPol > 1S) Then
-            h1px_SetSvRdy = 256 						'Error: Illegal parameter
+            h1px_SetSvRdy = ILLEGAL_PARAM 						'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1380,12 +1375,12 @@ Module h1pxl1a
 
         '-- Input parameter check --
         If (wMid > 63S) Then
-            h1px_SetCmdPulse = 256 						'Error: Illegal parameter
+            h1px_SetCmdPulse = ILLEGAL_PARAM 						'Error: Illegal parameter
             Exit Function
         End If
 
         If (wCmdPls > 1S) Then
-            h1px_SetCmdPulse = 256 						'Error: Illegal parameter
+            h1px_SetCmdPulse = ILLEGAL_PARAM 						'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1426,12 +1421,12 @@ Module h1pxl1a
 
         '-- Input parameter check --
         If (wMid > 63S) Then
-            h1px_SetAccProfile = 256 					'Error: Illegal parameter
+            h1px_SetAccProfile = ILLEGAL_PARAM 					'Error: Illegal parameter
             Exit Function
         End If
 
         If (wPro > 1S) Then
-            h1px_SetAccProfile = 256 					'Error: Illegal parameter
+            h1px_SetAccProfile = ILLEGAL_PARAM 					'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1470,12 +1465,12 @@ Module h1pxl1a
 
         '-- Input parameter check --
         If (wMid > 63S) Then
-            h1px_SetAutoDec = 256 						'Error: Illegal parameter
+            h1px_SetAutoDec = ILLEGAL_PARAM 						'Error: Illegal parameter
             Exit Function
         End If
 
         If (wAuto > 1S) Then
-            h1px_SetAutoDec = 256 						'Error: Illegal parameter
+            h1px_SetAutoDec = ILLEGAL_PARAM 						'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1516,27 +1511,27 @@ Module h1pxl1a
 
         '-- Input parameter check --
         If (wMid > 63S) Then
-            h1px_SetSls = 256 							'Error: Illegal parameter
+            h1px_SetSls = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
         If ((wEnbl = 1S) And (lPsl <= lMsl)) Then
-            h1px_SetSls = 256 							'Error: Illegal parameter
+            h1px_SetSls = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
         If ((wEnbl = 1S) And (lPsl <= lMsl)) Then
-            h1px_SetSls = 256 							'Error: Illegal parameter
+            h1px_SetSls = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
         If (wEnbl > 1S) Then
-            h1px_SetSls = 256 							'Error: Illegal parameter
+            h1px_SetSls = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
         If (wStop > 1S) Then
-            h1px_SetSls = 256 							'Error: Illegal parameter
+            h1px_SetSls = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1592,12 +1587,12 @@ Module h1pxl1a
 
         '-- Input parameter check --
         If (wMid > 63S) Then
-            h1px_SetCtr3 = 256 							'Error: Illegal parameter
+            h1px_SetCtr3 = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
         If (wSrc > 4S) Then
-            h1px_SetCtr3 = 256 							'Error: Illegal parameter
+            h1px_SetCtr3 = ILLEGAL_PARAM 							'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1630,12 +1625,12 @@ Module h1pxl1a
 
         ' Check Input Parameter.
         If (wMid > 63S) Then
-            h1px_SetFHAdj = 256 						'Error: Illegal parameter
+            h1px_SetFHAdj = ILLEGAL_PARAM 						'Error: Illegal parameter
             Exit Function
         End If
 
         If (wEnbl > 1S) Then
-            h1px_SetFHAdj = 256 						'Error: Illegal parameter
+            h1px_SetFHAdj = ILLEGAL_PARAM 						'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1676,7 +1671,7 @@ Module h1pxl1a
         wSts = wRdm
 
         If (wMid > 63S) Then
-            h1px_ReadMainSts = 256
+            h1px_ReadMainSts = ILLEGAL_PARAM
             Exit Function
         End If
 
@@ -1719,7 +1714,7 @@ Module h1pxl1a
         dwSts = dwRdm
 
         If (wMid > 63S) Then
-            h1px_ReadErrorSts = 256 					'Error: Illegal parameter
+            h1px_ReadErrorSts = ILLEGAL_PARAM 					'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1746,7 +1741,7 @@ Module h1pxl1a
         dwSts = dwRdm
 
         If (wMid > 63S) Then
-            h1px_ReadEventSts = 256 					'Error: Illegal parameter
+            h1px_ReadEventSts = ILLEGAL_PARAM 					'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1773,7 +1768,7 @@ Module h1pxl1a
         dwSts = dwRdm
 
         If (wMid > 63S) Then
-            h1px_ReadExSts = 256 					'Error: Illegal parameter
+            h1px_ReadExSts = ILLEGAL_PARAM 					'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1801,7 +1796,7 @@ Module h1pxl1a
         byOutp = byRds
 
         If (wMid > 63S) Then
-            h1px_ReadOutp = 256 					'Error: Illegal parameter
+            h1px_ReadOutp = ILLEGAL_PARAM 					'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1828,7 +1823,7 @@ Module h1pxl1a
         dwSpd = uiMot
 
         If (wMid > 63S) Then
-            h1px_ReadSpd = 256  			'Error: Illegal parameter
+            h1px_ReadSpd = ILLEGAL_PARAM  			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1857,12 +1852,12 @@ Module h1pxl1a
 
         '-- Input Parameter Check --
         If (wMid > 63S) Then
-            h1px_ReadCtr = 256 				'Error: Illegal parameter
+            h1px_ReadCtr = ILLEGAL_PARAM 				'Error: Illegal parameter
             Exit Function
         End If
 
         If ((wCtr = 0S) Or (wCtr > 3S)) Then
-            h1px_ReadCtr = 256 				'Error: Illegal parameter
+            h1px_ReadCtr = ILLEGAL_PARAM 				'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1895,12 +1890,12 @@ Module h1pxl1a
         wRtc = 0
 
         If (wMid > 63S) Then
-            h1px_SetFLSpd = 256 			'Error: Illegal parameter
+            h1px_SetFLSpd = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
         If ((dwRfl = 0S) Or (100000 < dwRfl)) Then
-            h1px_SetFLSpd = 256 			'Error: Illegal parameter
+            h1px_SetFLSpd = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1920,12 +1915,12 @@ Module h1pxl1a
         wRtc = 0
 
         If (wMid > 63S) Then
-            h1px_SetAuxSpd = 256 			'Error: Illegal parameter
+            h1px_SetAuxSpd = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
         If ((dwRfa = 0S) Or (100000 < dwRfa)) Then
-            h1px_SetAuxSpd = 256 			'Error: Illegal parameter
+            h1px_SetAuxSpd = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1945,12 +1940,12 @@ Module h1pxl1a
         wRtc = 0
 
         If (wMid > 63S) Then
-            h1px_SetAccRate = 256 			'Error: Illegal parameter
+            h1px_SetAccRate = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
         If ((dwRur = 0S) Or (65535 < dwRur)) Then
-            h1px_SetAccRate = 256 			'Error: Illegal parameter
+            h1px_SetAccRate = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1971,12 +1966,12 @@ Module h1pxl1a
         wRtc = 0
 
         If (wMid > 63S) Then
-            h1px_SetDecRate = 256 			'Error: Illegal parameter
+            h1px_SetDecRate = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
         If (dwRdr > 65535) Then
-            h1px_SetDecRate = 256 			'Error: Illegal parameter
+            h1px_SetDecRate = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -1996,12 +1991,12 @@ Module h1pxl1a
         wRtc = 0
 
         If (wMid > 63S) Then
-            h1px_SetMult = 256 				'Error: Illegal parameter
+            h1px_SetMult = ILLEGAL_PARAM 				'Error: Illegal parameter
             Exit Function
         End If
 
         If ((dwRmg = 0S) Or (2047 < dwRmg)) Then
-            h1px_SetMult = 256 				'Error: Illegal parameter
+            h1px_SetMult = ILLEGAL_PARAM 				'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2021,12 +2016,12 @@ Module h1pxl1a
         wRtc = 0
 
         If (wMid > 63S) Then
-            h1px_SetEventMask = 256 		'Error: Illegal parameter
+            h1px_SetEventMask = ILLEGAL_PARAM 		'Error: Illegal parameter
             Exit Function
         End If
 
         If ((dwMsk And &HFFFF8000) <> 0S) Then
-            h1px_SetEventMask = 256 		'Error: Illegal parameter
+            h1px_SetEventMask = ILLEGAL_PARAM 		'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2048,7 +2043,7 @@ Module h1pxl1a
 
         '-- Input Parameter Check --
         If (wMid > 63S) Then
-            h1px_SetDecPoint = 256 			'Error: Illegal parameter
+            h1px_SetDecPoint = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2073,18 +2068,18 @@ Module h1pxl1a
 
         '--- Mid check ---------------------------------
         If (wMid > 63S) Then
-            h1px_WritOpeMode = 256 				      'Error: Illegal parameter
+            h1px_WritOpeMode = ILLEGAL_PARAM 				      'Error: Illegal parameter
             Exit Function
         End If
         If (wMode > 127S) Then
-            h1px_WritOpeMode = 256 				      'Error: Illegal parameter
+            h1px_WritOpeMode = ILLEGAL_PARAM 				      'Error: Illegal parameter
             Exit Function
         End If
         '--- Mode table check --------------------------
         wTbl = CInt(Val(Mid$(MOD_TBL, (wMode + 1S), 1S)))
         ' Val turns the table character into 0 or 1, so 0 means the mode is not allowed.
         If (wTbl = 0S) Then
-            h1px_WritOpeMode = 256 				      'Error: Illegal parameter
+            h1px_WritOpeMode = ILLEGAL_PARAM 				      'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2127,16 +2122,16 @@ Module h1pxl1a
 
         '--- Mid check ---------------------------------
         If (wMid > 63S) Then
-            h1px_WritSta = 256 					  'Error: Illegal parameter
+            h1px_WritSta = ILLEGAL_PARAM 					  'Error: Illegal parameter
             Exit Function
         End If
         '--- STA parameter check -----------------------
         If (wEnbl > 1S) Then
-            h1px_WritSta = 256 					  'Error: Illegal parameter
+            h1px_WritSta = ILLEGAL_PARAM 					  'Error: Illegal parameter
             Exit Function
         End If
         If (wTrg > 1S) Then
-            h1px_WritSta = 256 					  'Error: Illegal parameter
+            h1px_WritSta = ILLEGAL_PARAM 					  'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2191,20 +2186,20 @@ Module h1pxl1a
 
         '--- MidCheck ----------------------------------
         If (wMid > 63S) Then
-            h1px_WritStp = 256 					  'Error: Illegal parameter
+            h1px_WritStp = ILLEGAL_PARAM 					  'Error: Illegal parameter
             Exit Function
         End If
         '--- STPParameterCheck -------------------------
         If (wEnbl > 1S) Then
-            h1px_WritStp = 256 					  'Error: Illegal parameter
+            h1px_WritStp = ILLEGAL_PARAM 					  'Error: Illegal parameter
             Exit Function
         End If
         If (wStop > 1S) Then
-            h1px_WritStp = 256 					  'Error: Illegal parameter
+            h1px_WritStp = ILLEGAL_PARAM 					  'Error: Illegal parameter
             Exit Function
         End If
         If (wOut > 1S) Then
-            h1px_WritStp = 256 					  'Error: Illegal parameter
+            h1px_WritStp = ILLEGAL_PARAM 					  'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2260,12 +2255,12 @@ Module h1pxl1a
         wRtc = 0
 
         If (wMid > 63S) Then
-            h1px_WritFHSpd = 256 			'Error: Illegal parameter
+            h1px_WritFHSpd = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
         If ((dwRfh = 0S) Or (100000 < dwRfh)) Then
-            h1px_WritFHSpd = 256 			'Error: Illegal parameter
+            h1px_WritFHSpd = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2287,12 +2282,12 @@ Module h1pxl1a
 
         '-- Input Parameter Check --
         If (wMid > 63S) Then
-            h1px_WritPos = 256 				'Error: Illegal parameter
+            h1px_WritPos = ILLEGAL_PARAM 				'Error: Illegal parameter
             Exit Function
         End If
 
         If ((lDst < -134217728) Or (134217727 < lDst)) Then
-            h1px_WritPos = 256 				'Error: Illegal parameter
+            h1px_WritPos = ILLEGAL_PARAM 				'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2315,23 +2310,23 @@ Module h1pxl1a
 
         '-- Input Parameter Check --
         If (wMid > 63S) Then
-            h1px_WritCtr = 256 				'Error: Illegal parameter
+            h1px_WritCtr = ILLEGAL_PARAM 				'Error: Illegal parameter
             Exit Function
         End If
 
         If ((wCtr = 0S) Or (wCtr > 3S)) Then
-            h1px_WritCtr = 256 				'Error: Illegal parameter
+            h1px_WritCtr = ILLEGAL_PARAM 				'Error: Illegal parameter
             Exit Function
         End If
 
         If (wCtr = 3S) Then
             If ((lPre < -32768) Or (32767 < lPre)) Then
-                h1px_WritCtr = 256 			'Error: Illegal parameter
+                h1px_WritCtr = ILLEGAL_PARAM 			'Error: Illegal parameter
                 Exit Function
             End If
         Else
             If ((lPre < -134217728) Or (134217727 < lPre)) Then
-                h1px_WritCtr = 256 			'Error: Illegal parameter
+                h1px_WritCtr = ILLEGAL_PARAM 			'Error: Illegal parameter
                 Exit Function
             End If
         End If
@@ -2361,7 +2356,7 @@ Module h1pxl1a
         wRtc = 0
 
         If (wMid > 63S) Then
-            h1px_DecStop = 256 			'Error: Illegal parameter
+            h1px_DecStop = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2379,7 +2374,7 @@ Module h1pxl1a
         wRtc = 0
 
         If (wMid > 63S) Then
-            h1px_QuickStop = 256 			'Error: Illegal parameter
+            h1px_QuickStop = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2397,7 +2392,7 @@ Module h1pxl1a
         wRtc = 0
 
         If (wMid > 63S) Then
-            h1px_EmgStop = 256 				'Error: Illegal parameter
+            h1px_EmgStop = ILLEGAL_PARAM 				'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2416,7 +2411,7 @@ Module h1pxl1a
         wRtc = 0
 
         If (wMid > 63S) Then
-            h1px_AccStart = 256 			'Error: Illegal parameter
+            h1px_AccStart = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2434,7 +2429,7 @@ Module h1pxl1a
         wRtc = 0
 
         If (wMid > 63S) Then
-            h1px_CnstStartFH = 256 			'Error: Illegal parameter
+            h1px_CnstStartFH = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2452,7 +2447,7 @@ Module h1pxl1a
         wRtc = 0
 
         If (wMid > 63S) Then
-            h1px_CnstStartFL = 256 			'Error: Illegal parameter
+            h1px_CnstStartFL = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2472,12 +2467,12 @@ Module h1pxl1a
         wRtc = 0
 
         If (wMid > 63S) Then
-            h1px_MvAccStart = 256 			'Error: Illegal parameter
+            h1px_MvAccStart = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
         If ((lDst < -134217728) Or (134217727 < lDst)) Then
-            h1px_MvAccStart = 256 			'Error: Illegal parameter
+            h1px_MvAccStart = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2496,12 +2491,12 @@ Module h1pxl1a
         wRtc = 0
 
         If (wMid > 63S) Then
-            h1px_MvCnstStartFH = 256 		'Error: Illegal parameter
+            h1px_MvCnstStartFH = ILLEGAL_PARAM 		'Error: Illegal parameter
             Exit Function
         End If
 
         If ((lDst < -134217728) Or (134217727 < lDst)) Then
-            h1px_MvCnstStartFH = 256 		'Error: Illegal parameter
+            h1px_MvCnstStartFH = ILLEGAL_PARAM 		'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2520,12 +2515,12 @@ Module h1pxl1a
         wRtc = 0
 
         If (wMid > 63S) Then
-            h1px_MvCnstStartFL = 256 		'Error: Illegal parameter
+            h1px_MvCnstStartFL = ILLEGAL_PARAM 		'Error: Illegal parameter
             Exit Function
         End If
 
         If ((lDst < -134217728) Or (134217727 < lDst)) Then
-            h1px_MvCnstStartFL = 256 		'Error: Illegal parameter
+            h1px_MvCnstStartFL = ILLEGAL_PARAM 		'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2550,12 +2545,12 @@ Module h1pxl1a
 
         '-- Input Parameter Check --
         If (wMid > 63S) Then
-            h1px_SetGroup = 256 			'Error: Illegal parameter
+            h1px_SetGroup = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
         If (wGroup > 8S) Then
-            h1px_SetGroup = 256 			'Error: Illegal parameter
+            h1px_SetGroup = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2585,11 +2580,11 @@ Module h1pxl1a
         wRtc = 0
 
         If (wGroup > 8S) Then
-            h1px_GrpStop = 256 				'Error: Illegal parameter
+            h1px_GrpStop = ILLEGAL_PARAM 				'Error: Illegal parameter
             Exit Function
         End If
 
-        wKod = (&H2002S Or (wGroup * 2 ^ 8))		 '2002:Group stop.
+        wKod = (GRPSTP Or (wGroup * 2 ^ 8))		 '2002:Group stop.
 
         wRtc = mct110_wCenCmd(hDevID, 0S, wKod)
         If (wRtc <> 0) Then
@@ -2617,7 +2612,7 @@ Module h1pxl1a
 
         '--- GroupCheck --------------------------------
         If (wGroup > 8S) Then
-            h1px_GrpAccStart = 256 			'Error: Illegal parameter
+            h1px_GrpAccStart = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2648,7 +2643,7 @@ Module h1pxl1a
             End If					'Check filter end, then command.
         Next wLoc			'Loop repeat.
 
-        wKod = (&H2001S Or (wGroup * 2 ^ 8))              '2001:Group start.
+        wKod = (GRPSTA Or (wGroup * 2 ^ 8))              '2001:Group start.
         wRtc = mct110_wCenCmd(hDevID, 0S, wKod)
         If (wRtc <> 0) Then
             h1px_GrpAccStart = wRtc
@@ -2673,7 +2668,7 @@ Module h1pxl1a
 
         '--- GroupCheck --------------------------------
         If (wGroup > 8S) Then
-            h1px_GrpCnstStartFH = 256 		'Error: Illegal parameter
+            h1px_GrpCnstStartFH = ILLEGAL_PARAM 		'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2703,7 +2698,7 @@ Module h1pxl1a
             End If				'Check filter end, Then command.
         Next wLoc				'roop repeat.
 
-        wKod = (&H2001S Or (wGroup * 2 ^ 8))            '2001:Group start.
+        wKod = (GRPSTA Or (wGroup * 2 ^ 8))            '2001:Group start.
         wRtc = mct110_wCenCmd(hDevID, 0S, wKod)
         If (wRtc <> 0) Then
             h1px_GrpCnstStartFH = wRtc
@@ -2729,7 +2724,7 @@ Module h1pxl1a
 
         '--- GroupCheck --------------------------------
         If (wGroup > 8S) Then
-            h1px_GrpCnstStartFL = 256 		'Error: Illegal parameter
+            h1px_GrpCnstStartFL = ILLEGAL_PARAM 		'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2759,7 +2754,7 @@ Module h1pxl1a
             End If					'Check filter end, then command.
         Next wLoc            'Loop repeat.
 
-        wKod = (&H2001S Or (wGroup * 2 ^ 8))                                '2001:Group start.
+        wKod = (GRPSTA Or (wGroup * 2 ^ 8))                                '2001:Group start.
         wRtc = mct110_wCenCmd(hDevID, 0S, wKod)
         If (wRtc <> 0) Then
             h1px_GrpCnstStartFL = wRtc
@@ -2780,7 +2775,7 @@ Module h1pxl1a
 
         '-- Input Parameter Check --
         If (wMid > 63S) Then
-            h1px_SvOn = 256 				'Error: Illegal parameter
+            h1px_SvOn = ILLEGAL_PARAM 				'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2805,7 +2800,7 @@ Module h1pxl1a
 
         '-- Input Parameter Check --
         If (wMid > 63S) Then
-            h1px_SvOff = 256 				'Error: Illegal parameter
+            h1px_SvOff = ILLEGAL_PARAM 				'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2831,7 +2826,7 @@ Module h1pxl1a
 
         '-- Parameter Check --
         If (wMid > 63S) Then
-            h1px_SvResetOn = 256 			'Error: Illegal parameter
+            h1px_SvResetOn = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2857,7 +2852,7 @@ Module h1pxl1a
 
         '-- Parameter Check --
         If (wMid > 63S) Then
-            h1px_SvResetOff = 256 			'Error: Illegal parameter
+            h1px_SvResetOff = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2884,7 +2879,7 @@ Module h1pxl1a
 
         '-- Parameter Check --
         If (wMid > 63S) Then
-            h1px_SvTlOn = 256 				'Error: Illegal parameter
+            h1px_SvTlOn = ILLEGAL_PARAM 				'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2910,7 +2905,7 @@ Module h1pxl1a
 
         '-- Parameter Check --
         If (wMid > 63S) Then
-            h1px_SvTlOff = 256 			                     'Error: Illegal parameter
+            h1px_SvTlOff = ILLEGAL_PARAM 			                     'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2937,7 +2932,7 @@ Module h1pxl1a
 
         '-- Parameter Check --
         If (wMid > 63S) Then
-            h1px_SvGainOn = 256 		    		'Error: Illegal parameter
+            h1px_SvGainOn = ILLEGAL_PARAM 		    		'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2963,7 +2958,7 @@ Module h1pxl1a
 
         '-- Parameter Check --
         If (wMid > 63S) Then
-            h1px_SvGainOff = 256 		    		'Error: Illegal parameter
+            h1px_SvGainOff = ILLEGAL_PARAM 		    		'Error: Illegal parameter
             Exit Function
         End If
 
@@ -2990,7 +2985,7 @@ Module h1pxl1a
 
         '-- Input Parameter Check --
         If (wMid > 63S) Then
-            h1px_PMOn = 256 			'Error: Illegal parameter
+            h1px_PMOn = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -3017,7 +3012,7 @@ Module h1pxl1a
 
         '-- Input Parameter Check --
         If (wMid > 63S) Then
-            h1px_PMOff = 256 				'Error: Illegal parameter
+            h1px_PMOff = ILLEGAL_PARAM 				'Error: Illegal parameter
             Exit Function
         End If
 
@@ -3046,33 +3041,33 @@ Module h1pxl1a
 
         ' Check input parameter.
         If (dwTim = 0S) Then
-            h1px_CalAccRate = 256 			'Error: Illegal parameter
+            h1px_CalAccRate = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
         If ((dwRfl = 0S) Or (100000 < dwRfl)) Then
-            h1px_CalAccRate = 256 			'Error: Illegal parameter
+            h1px_CalAccRate = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
         If ((dwRfh = 0S) Or (100000 < dwRfh)) Then
-            h1px_CalAccRate = 256 			'Error: Illegal parameter
+            h1px_CalAccRate = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
         If (dwRfh <= dwRfl) Then
-            h1px_CalAccRate = 256 			'Error: Illegal parameter
+            h1px_CalAccRate = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
         ' For example, with FH 2000 and FL 200, dwRus may be at most 900.
         If ((dwRfh - dwRfl) / 2S < dwRus) Then
-            h1px_CalAccRate = 256 			'Error: Illegal parameter
+            h1px_CalAccRate = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
         If (wPro > 1S) Then
-            h1px_CalAccRate = 256 			'Error: Illegal parameter
+            h1px_CalAccRate = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -3094,7 +3089,7 @@ Module h1pxl1a
         End If
 
         If ((65535 < dwRts) Or (CInt(dwRts) < 1S)) Then
-            h1px_CalAccRate = 256 			'Error: Illegal parameter
+            h1px_CalAccRate = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -3118,37 +3113,37 @@ Module h1pxl1a
         Dim dwTem As Double
 
         If ((dwRfl = 0S) Or (100000 < dwRfl)) Then
-            h1px_CalDecPoint = 256 			'Error: Illegal parameter
+            h1px_CalDecPoint = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
         If ((dwRfh = 0S) Or (100000 < dwRfh)) Then
-            h1px_CalDecPoint = 256 			'Error: Illegal parameter
+            h1px_CalDecPoint = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
         If (dwRfh <= dwRfl) Then
-            h1px_CalDecPoint = 256 			'Error: Illegal parameter
+            h1px_CalDecPoint = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
         If ((dwRmg < 1S) Or (2047S < dwRmg)) Then
-            h1px_CalDecPoint = 256 			'Error: Illegal parameter
+            h1px_CalDecPoint = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
         If ((dwRdr = 0S) Or (65535 < dwRdr)) Then
-            h1px_CalDecPoint = 256 			'Error: Illegal parameter
+            h1px_CalDecPoint = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
         If ((dwRfh - dwRfl) / 2S < dwRds) Then
-            h1px_CalDecPoint = 256 			'Error: Illegal parameter
+            h1px_CalDecPoint = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
         If (wPro > 1S) Then
-            h1px_CalDecPoint = 256 			'Error: Illegal parameter
+            h1px_CalDecPoint = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 
@@ -3173,10 +3168,10 @@ Module h1pxl1a
         End If
 
         ' CInt throws OverflowException when dbDec is beyond the Integer range, so such inputs
-        ' raise an exception instead of returning 256. In range, CInt rounds to the nearest whole
-        ' number.
+        ' raise an exception instead of returning ILLEGAL_PARAM. In range, CInt rounds to the
+        ' nearest whole number.
         If ((16777215 < CInt(dbDec)) Or (CInt(dbDec) = 0)) Then
-            h1px_CalDecPoint = 256 			'Error: Illegal parameter
+            h1px_CalDecPoint = ILLEGAL_PARAM 			'Error: Illegal parameter
             Exit Function
         End If
 

@@ -112,41 +112,41 @@ Module s1p10002Module
 	Function MntErrMsg(ByVal code As Integer)
 		Dim retsts As Integer
 		Dim err_msg As String
-		Dim mdl_no, ret As Short
+		Dim mdl_no, bit_no As Short
 		Dim rcsts As Short
 		err_msg = ""
 		
 		' Each bit set in code adds one line, so several causes can be listed together. Bits 24 to
 		' 26 are the exception: they hold one communication error number from 1 to 6. With no
 		' known bit set, the message box is empty.
-		If (code And 1) Then
+		If (code And NOT_FOUND) Then
 			err_msg = err_msg & vbCrLf & "ﾃﾞﾊﾞｲｽが存在しない."
 		End If
-		If (code And 2) Then
+		If (code And ALREADY_OPENED) Then
 			err_msg = err_msg & vbCrLf & "多重ｵｰﾌﾟﾝ."
 		End If
-		If (code And 4) Then
+		If (code And INSUFFICIENT_MEMORY) Then
 			err_msg = err_msg & vbCrLf & "ﾒﾓﾘ不足."
 		End If
-		If (code And 8) Then
+		If (code And INVALID_HANDLE) Then
 			err_msg = err_msg & vbCrLf & "無効なﾊﾝﾄﾞﾙ."
 		End If
-		If (code And &H10S) Then
+		If (code And NOT_READY) Then
 			err_msg = err_msg & vbCrLf & "ﾃﾞﾊﾞｲｽの入出力ﾎﾟｰﾄ使用不能."
 		End If
-		If (code And &H20S) Then
+		If (code And ILLEGAL_DEVICE) Then
 			err_msg = err_msg & vbCrLf & "ﾎﾞｰﾄﾞｺｰﾄﾞが読めない."
 		End If
-		If (code And &H100S) Then
+		If (code And ILLEGAL_PARAM) Then
 			err_msg = err_msg & vbCrLf & "引数範囲外."
 		End If
-		If (code And &H100000) Then
+		If (code And MODULE_OVERCOUNT) Then
 			err_msg = err_msg & vbCrLf & "ﾓｼﾞｭｰﾙの数が1ﾗｲﾝ33個以上."
 		End If
-		If (code And &H200000) Then
+		If (code And NO_LOCAL) Then
 			err_msg = err_msg & vbCrLf & "ﾛｰｶﾙﾃﾞﾊﾞｲｽなし."
 		End If
-		If (code And &H10000) Then
+		If (code And CYC_COM_ERROR) Then
 			' For a cyclic communication error, the error word of each module group 0 to 3 is read
 			' and the same value is written back.
 			retsts = mct110_wCenCmd(hDev, LINE_NO, &H3100S)
@@ -155,22 +155,22 @@ Module s1p10002Module
 				retsts = mct110_wLclCycErr(hDev, LINE_NO, mdl_no, rcsts)
 				' Each of the 16 bits in rcsts is one module, and its ID is bit + group * 16. For
 				' example, group 2, bit 3 gives ID 35.
-				For ret = 0 To (MAX_BRD - 1)
-					If (rcsts And 2 ^ ret) Then
-						err_msg = err_msg & "ﾓｼﾞｭｰﾙID:" & (ret + mdl_no * MAX_BRD)
+				For bit_no = 0 To (MAX_BRD - 1)
+					If (rcsts And 2 ^ bit_no) Then
+						err_msg = err_msg & "ﾓｼﾞｭｰﾙID:" & (bit_no + mdl_no * MAX_BRD)
 					End If
 				Next 
 			Next 
 			
 			err_msg = err_msg & vbCrLf & "ｻｲｸﾘｯｸ通信ｴﾗｰ."
 		End If
-		If (code And &H20000) Then
+		If (code And CYC_COM_STOP) Then
 			err_msg = err_msg & vbCrLf & "ｻｲｸﾘｯｸ通信停止中."
 		End If
-		If (code And &H40000) Then
+		If (code And DATA_COM_ERROR) Then
 			err_msg = err_msg & vbCrLf & "ﾃﾞｰﾀ通信ｴﾗｰ."
 		End If
-		If (code And &H80000) Then
+		If (code And COM_OTHER_ERROR) Then
 			err_msg = err_msg & vbCrLf & "その他の通信ｴﾗｰ."
 		End If
 		If (code And &H7000000) = NO_RESPONCE Then
@@ -191,14 +191,14 @@ Module s1p10002Module
 		If (code And &H7000000) = SEND_NO_DATA Then
 			err_msg = err_msg & vbCrLf & "送信ﾃﾞｰﾀなし."
 		End If
-		If (code And &H400000) Then
+		If (code And ILL_ACCESS_COM) Then
 			err_msg = err_msg & vbCrLf & "通信中の不正なｱｸｾｽ."
 		End If
-		If (code And &H800000) Then
+		If (code And SEND_DATA_NONUSE) Then
 			err_msg = err_msg & vbCrLf & "未使用ﾃﾞﾊﾞｲｽにﾃﾞｰﾀ送信."
 		End If
-		' As an Integer, &H80000000 is the sign bit, so any negative code adds this line.
-		If (code And &H80000000) Then
+		' As an Integer, OTHER_ERROR is the sign bit, so any negative code adds this line.
+		If (code And OTHER_ERROR) Then
 			err_msg = err_msg & vbCrLf & "その他のｴﾗｰ."
 		End If
 		MsgBox(err_msg, MsgBoxStyle.OkOnly, "Motionnet Error Message")

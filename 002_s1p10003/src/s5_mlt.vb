@@ -604,14 +604,12 @@ Friend Class s5_mlt
 			Exit Function
 		End If
 		
-		' The literal 1 here is the group number. It must stay equal to GRP_NO, or the group
-		' start and stop will not reach these axes.
-		Rtn = h1pxl1a.h1px_SetGroup(hDev, 0, 0, 1)
+		Rtn = h1pxl1a.h1px_SetGroup(hDev, 0, 0, GRP_NO)
 		If Rtn Then
                mltInit = Rtn
 			Exit Function
 		End If
-		Rtn = h1pxl1a.h1px_SetGroup(hDev, 0, 1, 1)
+		Rtn = h1pxl1a.h1px_SetGroup(hDev, 0, 1, GRP_NO)
 		If Rtn Then
                mltInit = Rtn
 			Exit Function
