@@ -145,11 +145,6 @@ Friend Class MainForm
 		Next
 	End Sub
 	
-    Private Sub MainForm_FormClosing(ByVal eventSender As Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Dim Cancel As Short = eventArgs.Cancel
-        eventArgs.Cancel = Cancel
-    End Sub
-	
 	''' <summary>
 	''' close_board runs before End, because End terminates the process at once and nothing after it
 	''' runs.

@@ -1,6 +1,5 @@
 Option Explicit On 
 Imports VB = Microsoft.VisualBasic
-Imports hmct110
 
 Module s1d32003Module
 

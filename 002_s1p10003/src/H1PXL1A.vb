@@ -479,12 +479,10 @@ Module h1pxl1a
     Public Function h1px_InitMotionModule(ByVal hDevID As Integer, ByVal wLine As Short, ByVal wMid As Short) As Integer
         ' Software-resets one module and loads the IR* values, but only when its filter byte is
         ' 139; for any other filter byte nothing is written. wLine must be 0 or 1.
-        Dim ltb As Integer			'Temporary value
         Dim RtCode As Integer
         Dim byFil As Byte			'Filter
 
         RtCode = 0
-        ltb = 0
 
         '--- Motion module filter check ----------------
         If (wLine > 1S) Then
@@ -3037,7 +3035,6 @@ Module h1pxl1a
         ' non-zero, FL and FH must be 1 to 100000 with FH above FL, and dwRus must be at most half
         ' of FH minus FL. The result must come out between 1 and 65535.
         Dim dwRts As Double
-        Dim dwTmp As Double
 
         ' Check input parameter.
         If (dwTim = 0S) Then
@@ -3075,16 +3072,16 @@ Module h1pxl1a
             ' Linear profile: UR = 5000 * dwTim / (FH - FL) - 1. With dwTim 100, FH 2000 and FL
             ' 200: 500000 / 1800 - 1 = 276.78, stored as 277. 5000 * dwTim is Integer arithmetic
             ' and overflows for dwTim above 429496.
-            dwRts = CDbl(5000 * dwTim / CDbl((dwRfh - dwRfl))) - 1
+            dwRts = 5000 * dwTim / (dwRfh - dwRfl) - 1
         Else
             If (dwRus = 0S) Then
                 ' An S-curve with dwRus 0 uses half the factor, so the same inputs give 137.89,
                 ' stored as 138.
-                dwRts = CDbl(2500 * dwTim / CDbl((dwRfh - dwRfl))) - 1
+                dwRts = 2500 * dwTim / (dwRfh - dwRfl) - 1
             Else
                 ' With dwRus 100 the divisor becomes 1800 + 200 = 2000, giving 500000 / 2000 - 1 =
                 ' 249.
-                dwRts = CDbl(5000 * dwTim / CDbl((dwRfh - dwRfl + 2S * dwRus))) - 1
+                dwRts = 5000 * dwTim / (dwRfh - dwRfl + 2S * dwRus) - 1
             End If
         End If
 

@@ -27,13 +27,6 @@ Public Class s0_menu
 
     End Sub
 
-    Private Sub s0_menu_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Dim Cancel As Short = eventArgs.Cancel
-
-        eventArgs.Cancel = Cancel
-
-    End Sub
-
     ''' <summary>
     ''' End stops the whole process, so closing this menu also closes any sample screen opened from
     ''' it.
@@ -45,7 +38,6 @@ Public Class s0_menu
 
     Private Sub OprMode_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OprMode.Click
 
-        Dim f0 As s0_menu = New s0_menu()
         Dim f1 As s1_dev = New s1_dev()
         Dim f2 As s2_org = New s2_org()
         Dim f3 As s3_cnt = New s3_cnt()

@@ -55,11 +55,6 @@ Partial Friend Class s1_dev
 		CmbAdr.Text = ""
 	End Sub
 	' /*---- フォームイベント処理 ------------------------------------------------*/
-	Private Sub s1_dev_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-		Dim Cancel As Short = eventArgs.Cancel
-		
-		eventArgs.Cancel = Cancel
-	End Sub
 	Private Sub s1_dev_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
 		
 		Dim menu As s0_menu

@@ -203,11 +203,6 @@ Friend Class s2_org
 		OrgStsTmr.Interval = 100
 
 	End Sub
-	Private Sub s2_org_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-		Dim Cancel As Short = eventArgs.Cancel
-		
-		eventArgs.Cancel = Cancel
-	End Sub
 	Private Sub s2_org_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Closed
 		Dim menu As s0_menu
 		menu = New s0_menu
@@ -242,8 +237,7 @@ Friend Class s2_org
         End If
 
 		'原点復帰速度の設定
-		rtn = CInt(Val(TxtRFH.Text))
-        rtn = h1pxl1a.h1px_WritFHSpd(hDev, 0, 0, rtn)
+        rtn = h1pxl1a.h1px_WritFHSpd(hDev, 0, 0, CInt(Val(TxtRFH.Text)))
         If rtn <> 0 Then
             Call MntErrMsg(rtn)
             Exit Sub
@@ -296,8 +290,7 @@ Friend Class s2_org
         End If
 
 		'原点復帰速度の設定
-		rtn = CInt(Val(TxtRFH.Text))
-        rtn = h1pxl1a.h1px_WritFHSpd(hDev, 0, 0, rtn)
+        rtn = h1pxl1a.h1px_WritFHSpd(hDev, 0, 0, CInt(Val(TxtRFH.Text)))
         If rtn <> 0 Then
             Call MntErrMsg(rtn)
             Exit Sub
@@ -347,8 +340,7 @@ Friend Class s2_org
         End If
 
 		'原点復帰速度の設定
-		rtn = CInt(Val(TxtRFH.Text))
-        rtn = h1pxl1a.h1px_WritFHSpd(hDev, 0, 0, rtn)
+        rtn = h1pxl1a.h1px_WritFHSpd(hDev, 0, 0, CInt(Val(TxtRFH.Text)))
         If rtn <> 0 Then
             Call MntErrMsg(rtn)
             Exit Sub

@@ -201,12 +201,6 @@ Partial Friend Class s3_cnt
         CntStsTmr.Interval = 100
 
     End Sub
-    Private Sub s3_cnt_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Dim Cancel As Short = eventArgs.Cancel
-
-        eventArgs.Cancel = Cancel
-
-    End Sub
     Private Sub s3_cnt_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
 
         Dim menu As New s0_menu()

@@ -62,18 +62,6 @@ Friend Class s4_pos
 
 	End Sub
 	'-------------------------------------------------------------------------------
-	' フォームクラスの Closeing イベントです。
-	'-------------------------------------------------------------------------------
-    Private Sub s4_pos_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-        ' Cancel is converted to Short and written back unchanged (True becomes -1, which converts
-        ' back to True).
-        Dim Cancel As Short = eventArgs.Cancel
-
-        eventArgs.Cancel = Cancel
-
-    End Sub
-
-	'-------------------------------------------------------------------------------
 	' フォームクラスの終了のイベントです。
 	'-------------------------------------------------------------------------------
     Private Sub s4_pos_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Closed

@@ -93,7 +93,7 @@ Friend Class s5_mlt
 						' one. mltMsg tests each bit, so a word with two or more bits set
 						' shows each of their messages.
 						If sError(i) And &H77FF Then
-							Call mltMsg(CInt(sError(i)), i)
+							Call mltMsg(sError(i), i)
 							' Bit i of gSts marks axis i as finished. Pow gives 1 for axis 0
 							' and 2 for axis 1, and once both are set (3) Start is enabled
 							' again and gSts is cleared.
@@ -167,7 +167,7 @@ Friend Class s5_mlt
 							Exit Sub
 						End If
 						If sError(i) And &H77FF Then
-							Call mltMsg(CInt(sError(i)), i)
+							Call mltMsg(sError(i), i)
 							gSts = gSts Or Math.Pow(2, i)
 						End If
 					End If
@@ -349,11 +349,6 @@ Friend Class s5_mlt
 	End Sub
 	
 	
-	Private Sub s5_mlt_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-		Dim Cancel As Short = eventArgs.Cancel
-		eventArgs.Cancel = Cancel
-	End Sub
-	
 	Private Sub s5_mlt_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
 		
 		Dim menu As s0_menu
@@ -383,26 +378,26 @@ Friend Class s5_mlt
 		
 		' Val reads only the leading numeric part, and empty or non-numeric text gives 0.
 		' Storing into an Integer rounds to even: "12abc" gives 12, and "4000.5" gives 4000.
-		lPrm = CDbl(Val((TxtRFH0.Text)))
+		lPrm = Val(TxtRFH0.Text)
 		Rtn = h1pxl1a.h1px_WritFHSpd(hDev, 0, 0, lPrm)
 		If Rtn <> 0 Then
                MntErrMsg(Rtn)
 			Exit Sub
 		End If
-		lPrm = CDbl(Val((TxtRFH1.Text)))
+		lPrm = Val(TxtRFH1.Text)
 		Rtn = h1pxl1a.h1px_WritFHSpd(hDev, 0, 1, lPrm)
 		If Rtn <> 0 Then
                MntErrMsg(Rtn)
 			Exit Sub
 		End If
 		
-		lPrm = Val((TxtRMV0.Text))
+		lPrm = Val(TxtRMV0.Text)
 		Rtn = h1pxl1a.h1px_WritPos(hDev, 0, 0, lPrm)
 		If Rtn <> 0 Then
                MntErrMsg(Rtn)
 			Exit Sub
 		End If
-		lPrm = CDbl(Val((TxtRMV1.Text)))
+		lPrm = Val(TxtRMV1.Text)
 		Rtn = h1pxl1a.h1px_WritPos(hDev, 0, 1, lPrm)
 		If Rtn <> 0 Then
                MntErrMsg(Rtn)
@@ -584,9 +579,6 @@ Friend Class s5_mlt
 		
 		gMidPrm(0) = 0
 		gMidPrm(1) = 0
-		
-		gIntFlg(0) = CShort(1)
-		gIntFlg(1) = CShort(16)
 		
 		' With both entries equal, the mask is written once as 1 Or 16 = 17.
 		If gMidPrm(0) = gMidPrm(1) Then
