@@ -54,14 +54,14 @@ Partial Friend Class s3_cnt
         Dim exsts1 As Integer
         Dim outp1 As Byte
         Dim spd1, ctr1 As Integer
-        Dim erreqd As Integer
-        erreqd = 0
+        Dim rtn As Integer
+        rtn = 0
 
         ' Main status bit 4 means an error cause is pending and bit 8 means an event cause is
         ' pending. Both are checked on every tick.
-        erreqd = h1px_ReadMainSts(hDev, 0, 0, mainsts1)
-        If erreqd <> 0 Then
-            Call MntErrMsg(erreqd)
+        rtn = h1px_ReadMainSts(hDev, 0, 0, mainsts1)
+        If rtn <> 0 Then
+            Call MntErrMsg(rtn)
             CntStsTmr.Enabled = False
             Exit Sub
         End If
@@ -71,9 +71,9 @@ Partial Friend Class s3_cnt
         'タイマーは停止しない
         If (mainsts1 And 4) Then
             '要因取得
-            erreqd = h1px_ReadErrorSts(hDev, 0, 0, perr1)
-            If erreqd <> 0 Then
-                MntErrMsg(erreqd)
+            rtn = h1px_ReadErrorSts(hDev, 0, 0, perr1)
+            If rtn <> 0 Then
+                MntErrMsg(rtn)
                 CntStsTmr.Enabled = False
                 Exit Sub
             End If
@@ -93,9 +93,9 @@ Partial Friend Class s3_cnt
         'イベント要因が発生した時、
         'START,STOPボタンをEnable。
         If (mainsts1 And 8) Then
-            erreqd = h1px_ReadEventSts(hDev, 0, 0, pevent1)
-            If erreqd <> 0 Then
-                MntErrMsg(erreqd)
+            rtn = h1px_ReadEventSts(hDev, 0, 0, pevent1)
+            If rtn <> 0 Then
+                MntErrMsg(rtn)
                 CntStsTmr.Enabled = False
                 Exit Sub
             End If
@@ -106,9 +106,9 @@ Partial Friend Class s3_cnt
                 ' device.
                 CntStsTmr.Enabled = False
                 While mainsts1 And 8
-                    erreqd = h1px_ReadMainSts(hDev, 0, 0, mainsts1)
-                    If erreqd <> 0 Then
-                        MntErrMsg(erreqd)
+                    rtn = h1px_ReadMainSts(hDev, 0, 0, mainsts1)
+                    If rtn <> 0 Then
+                        MntErrMsg(rtn)
                         CntStsTmr.Enabled = False
                         Exit Sub
                     End If
@@ -126,9 +126,9 @@ Partial Friend Class s3_cnt
         End If
 
         '+ELS MELS SVALMが発生した時、ラベルの色を赤に変更
-        erreqd = h1px_ReadExSts(hDev, 0, 0, exsts1)
-        If erreqd <> 0 Then
-            MntErrMsg(erreqd)
+        rtn = h1px_ReadExSts(hDev, 0, 0, exsts1)
+        If rtn <> 0 Then
+            MntErrMsg(rtn)
             CntStsTmr.Enabled = False
             Exit Sub
         End If
@@ -153,9 +153,9 @@ Partial Friend Class s3_cnt
         End If
 
         'サーボオンが発生した時、ラベルの色を緑に変更	
-        erreqd = h1px_ReadOutp(hDev, 0, 0, outp1)
-        If erreqd <> 0 Then
-            MntErrMsg(erreqd)
+        rtn = h1px_ReadOutp(hDev, 0, 0, outp1)
+        If rtn <> 0 Then
+            MntErrMsg(rtn)
             CntStsTmr.Enabled = False
             Exit Sub
         End If
@@ -167,17 +167,17 @@ Partial Friend Class s3_cnt
         End If
 
         '指令位置、指令速度情報を更新
-        erreqd = h1px_ReadCtr(hDev, 0, 0, 1, ctr1)
-        If erreqd <> 0 Then
-            MntErrMsg(erreqd)
+        rtn = h1px_ReadCtr(hDev, 0, 0, 1, ctr1)
+        If rtn <> 0 Then
+            MntErrMsg(rtn)
             CntStsTmr.Enabled = False
             Exit Sub
         End If
         ' Position and speed are shown as raw Integer text, in pulses and pps.
         LblCtr.Text = ctr1
-        erreqd = h1px_ReadSpd(hDev, 0, 0, spd1)
-        If erreqd <> 0 Then
-            MntErrMsg(erreqd)
+        rtn = h1px_ReadSpd(hDev, 0, 0, spd1)
+        If rtn <> 0 Then
+            MntErrMsg(rtn)
             CntStsTmr.Enabled = False
             Exit Sub
         End If
@@ -216,12 +216,12 @@ Partial Friend Class s3_cnt
     End Sub
     Private Sub BtnPAcc_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnPAcc.Click
 
-        Dim erreqd As Integer
+        Dim rtn As Integer
         ' The operation mode is the only difference between the + and - buttons: 0 for + and 8 for
         ' -. The mode and speed must be written before the start call.
-        erreqd = h1px_WritOpeMode(hDev, 0, 0, 0)
-        If erreqd <> 0 Then
-            Call MntErrMsg(erreqd)
+        rtn = h1px_WritOpeMode(hDev, 0, 0, 0)
+        If rtn <> 0 Then
+            Call MntErrMsg(rtn)
             Exit Sub
         End If
 
@@ -229,19 +229,19 @@ Partial Friend Class s3_cnt
         ' Val reads leading digits and returns 0 for text with none. For example "12ab" gives 12
         ' and "" gives 0. The fractional result is rounded into Integer.
         Spd = Val(TxtRFH.Text)
-        erreqd = h1px_WritFHSpd(hDev, 0, 0, Spd)
-        If erreqd <> 0 Then
-            Call MntErrMsg(erreqd)
+        rtn = h1px_WritFHSpd(hDev, 0, 0, Spd)
+        If rtn <> 0 Then
+            Call MntErrMsg(rtn)
             Exit Sub
         End If
-        erreqd = h1px_AccStart(hDev, 0, 0)
-        If erreqd <> 0 Then
-            Call MntErrMsg(erreqd)
+        rtn = h1px_AccStart(hDev, 0, 0)
+        If rtn <> 0 Then
+            Call MntErrMsg(rtn)
             Exit Sub
         End If
 
         ' The status text is cleared only after the start succeeds. The buttons stay disabled
-        ' until the timer sees an error cause within bits 0 to 10, or an end event.
+        ' until the timer sees a stop cause or an end event.
         LblStatus.Text = ""
 
         'Btn_p_acc Enabled を False にする	
@@ -257,23 +257,23 @@ Partial Friend Class s3_cnt
     End Sub
     Private Sub BtnMAcc_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnMAcc.Click
 
-        Dim erreqd As Integer
-        erreqd = h1px_WritOpeMode(hDev, 0, 0, 8)
-        If erreqd <> 0 Then
-            Call MntErrMsg(erreqd)
+        Dim rtn As Integer
+        rtn = h1px_WritOpeMode(hDev, 0, 0, 8)
+        If rtn <> 0 Then
+            Call MntErrMsg(rtn)
             Exit Sub
         End If
 
         Dim Spd As Integer
         Spd = Val(TxtRFH.Text)
-        erreqd = h1px_WritFHSpd(hDev, 0, 0, Spd)
-        If erreqd <> 0 Then
-            Call MntErrMsg(erreqd)
+        rtn = h1px_WritFHSpd(hDev, 0, 0, Spd)
+        If rtn <> 0 Then
+            Call MntErrMsg(rtn)
             Exit Sub
         End If
-        erreqd = h1px_AccStart(hDev, 0, 0)
-        If erreqd <> 0 Then
-            Call MntErrMsg(erreqd)
+        rtn = h1px_AccStart(hDev, 0, 0)
+        If rtn <> 0 Then
+            Call MntErrMsg(rtn)
             Exit Sub
         End If
 
@@ -292,25 +292,25 @@ Partial Friend Class s3_cnt
     End Sub
     Private Sub BtnPCst_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnPCst.Click
 
-        Dim erreqd As Integer
-        erreqd = h1px_WritOpeMode(hDev, 0, 0, 0)
-        If erreqd <> 0 Then
-            Call MntErrMsg(erreqd)
+        Dim rtn As Integer
+        rtn = h1px_WritOpeMode(hDev, 0, 0, 0)
+        If rtn <> 0 Then
+            Call MntErrMsg(rtn)
             Exit Sub
         End If
 
         Dim Spd As Integer
         Spd = Val(TxtRFH.Text)
-        erreqd = h1px_WritFHSpd(hDev, 0, 0, Spd)
-        If erreqd <> 0 Then
-            Call MntErrMsg(erreqd)
+        rtn = h1px_WritFHSpd(hDev, 0, 0, Spd)
+        If rtn <> 0 Then
+            Call MntErrMsg(rtn)
             Exit Sub
         End If
         ' Same steps as the high-speed start, but the move runs at constant FH speed with no
         ' acceleration.
-        erreqd = h1px_CnstStartFH(hDev, 0, 0)
-        If erreqd <> 0 Then
-            Call MntErrMsg(erreqd)
+        rtn = h1px_CnstStartFH(hDev, 0, 0)
+        If rtn <> 0 Then
+            Call MntErrMsg(rtn)
             Exit Sub
         End If
 
@@ -328,23 +328,23 @@ Partial Friend Class s3_cnt
     End Sub
     Private Sub BtnMCst_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnMCst.Click
 
-        Dim erreqd As Integer
-        erreqd = h1px_WritOpeMode(hDev, 0, 0, 8)
-        If erreqd <> 0 Then
-            Call MntErrMsg(erreqd)
+        Dim rtn As Integer
+        rtn = h1px_WritOpeMode(hDev, 0, 0, 8)
+        If rtn <> 0 Then
+            Call MntErrMsg(rtn)
             Exit Sub
         End If
 
         Dim Spd As Integer
         Spd = Val(TxtRFH.Text)
-        erreqd = h1px_WritFHSpd(hDev, 0, 0, Spd)
-        If erreqd <> 0 Then
-            Call MntErrMsg(erreqd)
+        rtn = h1px_WritFHSpd(hDev, 0, 0, Spd)
+        If rtn <> 0 Then
+            Call MntErrMsg(rtn)
             Exit Sub
         End If
-        erreqd = h1px_CnstStartFH(hDev, 0, 0)
-        If erreqd <> 0 Then
-            Call MntErrMsg(erreqd)
+        rtn = h1px_CnstStartFH(hDev, 0, 0)
+        If rtn <> 0 Then
+            Call MntErrMsg(rtn)
             Exit Sub
         End If
 
@@ -362,70 +362,70 @@ Partial Friend Class s3_cnt
 
     End Sub
     Private Sub BtnDstp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnDstp.Click
-        Dim erreqd As Integer
+        Dim rtn As Integer
         ' Stop commands leave the start buttons alone. They are re-enabled by the timer once the
         ' board reports the stop.
-        erreqd = h1px_DecStop(hDev, 0, 0)
-        If erreqd <> 0 Then
-            Call MntErrMsg(erreqd)
+        rtn = h1px_DecStop(hDev, 0, 0)
+        If rtn <> 0 Then
+            Call MntErrMsg(rtn)
         End If
     End Sub
     Private Sub BtnQstp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles BtnQstp.Click
-        Dim erreqd As Integer
-        erreqd = h1px_QuickStop(hDev, 0, 0)
-        If erreqd <> 0 Then
-            Call MntErrMsg(erreqd)
+        Dim rtn As Integer
+        rtn = h1px_QuickStop(hDev, 0, 0)
+        If rtn <> 0 Then
+            Call MntErrMsg(rtn)
         End If
     End Sub
     Private Sub OptSvon_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OptSvon.Click
-        Dim erreqd As Integer
+        Dim rtn As Integer
         Dim outp1 As Byte
 
         'サーボオン出力の情報取得
-        erreqd = h1px_ReadOutp(hDev, 0, 0, outp1)
-        If erreqd <> 0 Then
-            Call MntErrMsg(erreqd)
+        rtn = h1px_ReadOutp(hDev, 0, 0, outp1)
+        If rtn <> 0 Then
+            Call MntErrMsg(rtn)
             Exit Sub
         End If
 
         'サーボオン信号のON/OFF
         If (outp1 And (1)) Then
-            erreqd = h1px_SvOff(hDev, 0, 0)
+            rtn = h1px_SvOff(hDev, 0, 0)
         Else
-            erreqd = h1px_SvOn(hDev, 0, 0)
+            rtn = h1px_SvOn(hDev, 0, 0)
         End If
 
-        If erreqd <> 0 Then
-            Call MntErrMsg(erreqd)
+        If rtn <> 0 Then
+            Call MntErrMsg(rtn)
         End If
 
     End Sub
     Private Sub ChkEls_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ChkEls.CheckStateChanged
-        Dim erreqd As Integer
+        Dim rtn As Integer
         ' Any state other than Unchecked, including Indeterminate, sends 1 and shows "A".
         If ChkEls.CheckState <> 0 Then
-            erreqd = h1px_SetEls(hDev, 0, 0, 1, 0)
+            rtn = h1px_SetEls(hDev, 0, 0, 1, 0)
             ChkEls.Text = "A"
         Else
-            erreqd = h1px_SetEls(hDev, 0, 0, 0, 0)
+            rtn = h1px_SetEls(hDev, 0, 0, 0, 0)
             ChkEls.Text = "B"
         End If
-        If erreqd <> 0 Then
-            Call MntErrMsg(erreqd)
+        If rtn <> 0 Then
+            Call MntErrMsg(rtn)
         End If
 
     End Sub
     Private Sub ChkAlm_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ChkAlm.CheckStateChanged
-        Dim erreqd As Integer
+        Dim rtn As Integer
         If ChkAlm.CheckState <> 0 Then
-            erreqd = h1px_SetSvAlm(hDev, 0, 0, 1, 0)
+            rtn = h1px_SetSvAlm(hDev, 0, 0, 1, 0)
             ChkAlm.Text = "A"
         Else
-            erreqd = h1px_SetSvAlm(hDev, 0, 0, 0, 0)
+            rtn = h1px_SetSvAlm(hDev, 0, 0, 0, 0)
             ChkAlm.Text = "B"
         End If
-        If erreqd <> 0 Then
-            Call MntErrMsg(erreqd)
+        If rtn <> 0 Then
+            Call MntErrMsg(rtn)
         End If
     End Sub
     ''' <summary>

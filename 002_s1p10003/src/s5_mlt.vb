@@ -50,9 +50,9 @@ Friend Class s5_mlt
 		Dim Rtn As Integer
 		Dim i As Short
 		Dim bsts As Byte
-		Dim lStp1 As Integer
-		Dim lStp2 As Integer
-		Dim lStp3 As Integer
+		Dim lExSts As Integer
+		Dim lCtr As Integer
+		Dim lSpd As Integer
 		
 		Rtn = 0
 		
@@ -205,7 +205,7 @@ Friend Class s5_mlt
 		End If
 		' Bits &H20, &H40 and &H80 drive the SVALM, +ELS and -ELS indicators, shown red while
 		' set.
-		Rtn = Rtn Or h1pxl1a.h1px_ReadExSts(hDev, 0, gMid(0), lStp1)
+		Rtn = Rtn Or h1pxl1a.h1px_ReadExSts(hDev, 0, gMid(0), lExSts)
 		If Rtn <> 0 Then
                MntErrMsg(Rtn)
 			MltStsTmr.Enabled = False
@@ -213,19 +213,19 @@ Friend Class s5_mlt
 		End If
 		
 		
-		If lStp1 And &H20 Then
+		If lExSts And &H20 Then
 			LblAlm0.BackColor = System.Drawing.Color.Red
 		Else
 			LblAlm0.BackColor = System.Drawing.Color.White
 		End If
 		
-		If lStp1 And &H40 Then
+		If lExSts And &H40 Then
 			LblPel0.BackColor = System.Drawing.Color.Red
 		Else
 			LblPel0.BackColor = System.Drawing.Color.White
 		End If
 		
-		If lStp1 And &H80 Then
+		If lExSts And &H80 Then
 			LblMel0.BackColor = System.Drawing.Color.Red
 		Else
 			LblMel0.BackColor = System.Drawing.Color.White
@@ -240,44 +240,44 @@ Friend Class s5_mlt
 			LblSvon0.BackColor = System.Drawing.Color.White
 		End If
 		
-		Rtn = Rtn Or h1pxl1a.h1px_ReadCtr(hDev, 0, gMid(0), 1, lStp2)
+		Rtn = Rtn Or h1pxl1a.h1px_ReadCtr(hDev, 0, gMid(0), 1, lCtr)
 		If Rtn <> 0 Then
                MntErrMsg(Rtn)
 			MltStsTmr.Enabled = False
 			Exit Sub
 		End If
 		
-		LblCtr0.Text = CStr(lStp2)
+		LblCtr0.Text = CStr(lCtr)
 		
-		Rtn = Rtn Or h1pxl1a.h1px_ReadSpd(hDev, 0, gMid(0), lStp3)
+		Rtn = Rtn Or h1pxl1a.h1px_ReadSpd(hDev, 0, gMid(0), lSpd)
 		If Rtn <> 0 Then
                MntErrMsg(Rtn)
 			MltStsTmr.Enabled = False
 			Exit Sub
 		End If
 		
-		LblSpd0.Text = CStr(lStp3)
+		LblSpd0.Text = CStr(lSpd)
 		
-		Rtn = Rtn Or h1pxl1a.h1px_ReadExSts(hDev, 0, gMid(1), lStp1)
+		Rtn = Rtn Or h1pxl1a.h1px_ReadExSts(hDev, 0, gMid(1), lExSts)
 		If Rtn <> 0 Then
                MntErrMsg(Rtn)
 			MltStsTmr.Enabled = False
 			Exit Sub
 		End If
 		
-		If lStp1 And &H20 Then
+		If lExSts And &H20 Then
 			LblAlm1.BackColor = System.Drawing.Color.Red
 		Else
 			LblAlm1.BackColor = System.Drawing.Color.White
 		End If
 		
-		If lStp1 And &H40 Then
+		If lExSts And &H40 Then
 			LblPel1.BackColor = System.Drawing.Color.Red
 		Else
 			LblPel1.BackColor = System.Drawing.Color.White
 		End If
 		
-		If lStp1 And &H80 Then
+		If lExSts And &H80 Then
 			LblMel1.BackColor = System.Drawing.Color.Red
 		Else
 			LblMel1.BackColor = System.Drawing.Color.White
@@ -290,23 +290,23 @@ Friend Class s5_mlt
 			LblSvon1.BackColor = System.Drawing.Color.White
 		End If
 		
-		Rtn = Rtn Or h1pxl1a.h1px_ReadCtr(hDev, 0, gMid(1), 1, lStp2)
+		Rtn = Rtn Or h1pxl1a.h1px_ReadCtr(hDev, 0, gMid(1), 1, lCtr)
 		If Rtn <> 0 Then
                MntErrMsg(Rtn)
 			MltStsTmr.Enabled = False
 			Exit Sub
 		End If
 		
-		LblCtr1.Text = CStr(lStp2)
+		LblCtr1.Text = CStr(lCtr)
 		
-		Rtn = Rtn Or h1pxl1a.h1px_ReadSpd(hDev, 0, gMid(1), lStp3)
+		Rtn = Rtn Or h1pxl1a.h1px_ReadSpd(hDev, 0, gMid(1), lSpd)
 		If Rtn <> 0 Then
                MntErrMsg(Rtn)
 			MltStsTmr.Enabled = False
 			Exit Sub
 		End If
 		
-		LblSpd1.Text = CStr(lStp3)
+		LblSpd1.Text = CStr(lSpd)
 		
 	End Sub
 	
